@@ -10,3 +10,23 @@ if [ ${#need[@]} -gt 0 ]; then
   apt-get update -q
   apt-get install -y -q --no-install-recommends "${need[@]}"
 fi
+
+# A local CA and a certificate for localhost: Mono trusts the CA, and its HttpListener serves the
+# certificate on the stand-in services' https port (see README).
+ca_dir="$HOME/.bravonor-ca"
+https_ports="44300"
+mkdir -p "$ca_dir" "$HOME/.config/.mono/httplistener"
+if [ ! -f "$ca_dir/localhost.pem" ]; then
+  openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/CN=BravoNor local CA" \
+    -keyout "$ca_dir/ca.key" -out "$ca_dir/ca.pem" 2>/dev/null
+  openssl req -newkey rsa:2048 -nodes -subj "/CN=localhost" \
+    -keyout "$ca_dir/localhost.key" -out "$ca_dir/localhost.csr" 2>/dev/null
+  printf 'subjectAltName=DNS:localhost,IP:127.0.0.1\nextendedKeyUsage=serverAuth\n' > "$ca_dir/ext.cnf"
+  openssl x509 -req -in "$ca_dir/localhost.csr" -CA "$ca_dir/ca.pem" -CAkey "$ca_dir/ca.key" -CAcreateserial \
+    -days 3650 -extfile "$ca_dir/ext.cnf" -out "$ca_dir/localhost.pem" 2>/dev/null
+fi
+cert-sync --quiet --user "$ca_dir/ca.pem" >/dev/null
+for port in $https_ports; do
+  openssl x509 -in "$ca_dir/localhost.pem" -outform DER -out "$HOME/.config/.mono/httplistener/$port.cer"
+  openssl rsa -in "$ca_dir/localhost.key" -outform PVK -pvk-none -out "$HOME/.config/.mono/httplistener/$port.pvk" 2>/dev/null
+done

@@ -1,0 +1,44 @@
+' Stand-in services (not the real services): in-memory stand-ins, on loopback only, for the remote
+' web services that BravoNor calls. Each one is hosted by a WCF ServiceHost over one object that
+' keeps its state, over https on localhost (the setup script's certificate) where the client's
+' binding requires Transport, over http otherwise. Tests start them in-process with Start().
+Public Class StandInServices
+    Public Const HttpsBase As String = "https://localhost:44300/"
+    Public Const HttpBase As String = "http://127.0.0.1:8765/"
+
+    Private Shared ReadOnly mHosts As New List(Of ServiceHost)
+
+    ''' <summary>
+    ''' Starts every stand-in once; later calls do nothing.
+    ''' </summary>
+    Public Shared Sub Start()
+        SyncLock mHosts
+            If mHosts.Count > 0 Then Return
+        End SyncLock
+    End Sub
+
+    Public Shared Sub StopAll()
+        SyncLock mHosts
+            For Each h As ServiceHost In mHosts
+                h.Close()
+            Next
+            mHosts.Clear()
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Hosts pInstance (a service object with InstanceContextMode.Single) for pContract at pAddress,
+    ''' over BasicHttpBinding with Transport security when the address is https.
+    ''' </summary>
+    Friend Shared Sub Host(ByVal pInstance As Object, ByVal pContract As Type, ByVal pAddress As String)
+        Dim binding As New BasicHttpBinding(If(pAddress.StartsWith("https:"), BasicHttpSecurityMode.Transport, BasicHttpSecurityMode.None))
+        binding.MaxReceivedMessageSize = 100000000
+        binding.MaxBufferSize = 100000000
+        binding.ReaderQuotas.MaxArrayLength = 100000000
+        binding.ReaderQuotas.MaxStringContentLength = 100000000
+        Dim h As New ServiceHost(pInstance)
+        h.AddServiceEndpoint(pContract, binding, pAddress)
+        h.Open()
+        mHosts.Add(h)
+    End Sub
+End Class
