@@ -3,7 +3,7 @@
 Module Program
     Sub Main()
         StandInServices.Start()
-        Console.WriteLine("Stand-in services on " & StandInServices.HttpsBase & " and " & StandInServices.HttpBase)
+        Console.WriteLine("Stand-in services on " & StandInServices.HttpsBase & ", " & StandInServices.HttpBase & ", " & StandInServices.SapBase & " and " & StandInServices.AlboSmartBase)
         Console.WriteLine("Press Enter to stop.")
         Console.ReadLine()
         StandInServices.StopAll()

@@ -5,15 +5,29 @@
 Public Class StandInServices
     Public Const HttpsBase As String = "https://localhost:44300/"
     Public Const HttpBase As String = "http://127.0.0.1:8765/"
+    ' Plain HTTP stand-ins (HttpStandIn): SAP under SapBase, AlboSmart's Keycloak and back end on AlboSmartBase.
+    Public Const SapBase As String = "http://127.0.0.1:8766/http/"
+    Public Const AlboSmartBase As String = "http://127.0.0.1:8767/"
+    Public Shared Property Sap As SapStandIn
+    Public Shared Property Keycloak As KeycloakStandIn
+    Public Shared Property AlboSmart As AlboSmartBackEndStandIn
 
     Private Shared ReadOnly mHosts As New List(Of ServiceHost)
+    Private Shared ReadOnly mHttpStandIns As New List(Of HttpStandIn)
 
     ''' <summary>
     ''' Starts every stand-in once; later calls do nothing.
     ''' </summary>
     Public Shared Sub Start()
         SyncLock mHosts
-            If mHosts.Count > 0 Then Return
+            If mHosts.Count > 0 OrElse mHttpStandIns.Count > 0 Then Return
+            Sap = New SapStandIn
+            Sap.Start(SapBase)
+            Keycloak = New KeycloakStandIn
+            Keycloak.Start(AlboSmartBase & "auth/")
+            AlboSmart = New AlboSmartBackEndStandIn(Keycloak)
+            AlboSmart.Start(AlboSmartBase & "api/")
+            mHttpStandIns.AddRange({Sap, Keycloak, AlboSmart})
         End SyncLock
     End Sub
 
@@ -23,6 +37,10 @@ Public Class StandInServices
                 h.Close()
             Next
             mHosts.Clear()
+            For Each s As HttpStandIn In mHttpStandIns
+                s.Stop()
+            Next
+            mHttpStandIns.Clear()
         End SyncLock
     End Sub
 
