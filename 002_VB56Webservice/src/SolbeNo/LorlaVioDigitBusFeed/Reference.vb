@@ -3,7 +3,7 @@ Option Explicit On
 
 
 Imports VB56Webservice
-Namespace Global.SolbeNo.LorlaVioDigitBusFeed
+Namespace LorlaVioDigitBusFeed
     
     ''' <summary>
     ''' Wire record for one payment position in the PlugAndPayFeed namespace. DataContractSerializer

@@ -4,7 +4,7 @@ Imports System.Runtime.Serialization
 Imports System.ComponentModel
 
 
-Namespace Global.SolbeNo.PelbelixProtocollo
+Namespace PelbelixProtocollo
     
     ''' <summary>
     ''' This is the request to amend a registered document. With DataContract present, the data
