@@ -377,10 +377,6 @@ Namespace ObviDexPriveroCaricaDoc
             Return MyBase.Channel.CaricaQuoteIscrittiRiscossiEregistrati(errore, utente, password, CodiceFiscale, DataVersamento, Importo, Anno)
         End Function
         
-        Public Function CaricaQuoteIscrittiRiscossiEregistrati(<System.Runtime.InteropServices.Out()> ByRef errore As String, ByVal utente As String, ByVal password As String, ByVal CodiceFiscale As String, ByVal DataVersamento As System.Nullable(Of Date), ByVal Importo As System.Nullable(Of Decimal), ByVal Anno As System.Nullable(Of Integer), ByVal DataScadenza As System.Nullable(Of Date), ByVal Causale As String) As Boolean Implements VB56Webservice.ObviDexPriveroCaricaDoc.ICaricaDocumenti.CaricaQuoteIscrittiRiscossiEregistrati
-            Return MyBase.Channel.CaricaQuoteIscrittiRiscossiEregistrati(errore, utente, password, CodiceFiscale, DataVersamento, Importo, Anno, DataScadenza, Causale)
-        End Function
-        
         Public Function CaricaFileQuote(<System.Runtime.InteropServices.Out()> ByRef errore As String, ByVal utente As String, ByVal password As String, ByVal codiceFiscale As String, ByVal nomeFile As String, ByVal bufferFile() As Byte) As Boolean Implements VB56Webservice.ObviDexPriveroCaricaDoc.ICaricaDocumenti.CaricaFileQuote
             Return MyBase.Channel.CaricaFileQuote(errore, utente, password, codiceFiscale, nomeFile, bufferFile)
         End Function

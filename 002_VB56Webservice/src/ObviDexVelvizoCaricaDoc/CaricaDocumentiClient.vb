@@ -5,8 +5,8 @@ Option Explicit On
 Namespace ObviDexVelvizoCaricaDoc
     
     ''' <summary>
-    ''' Proxy for ICaricaDocumenti. Its Documento is the type in this namespace, a different type
-    ''' from the one ScaricaDocumentiClient returns, so values must be copied across field by field.
+    ''' Proxy for ICaricaDocumenti of this service, which holds only the 9-argument
+    ''' CaricaQuoteIscrittiRiscossiEregistrati and CaricaFileQuote.
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")>  _
@@ -35,30 +35,7 @@ Namespace ObviDexVelvizoCaricaDoc
         End Sub
         
         ''' <summary>
-        ''' Returns Nullable(Of Integer), so test HasValue before reading the result.
-        ''' </summary>
-        Public Function Carica(<System.Runtime.InteropServices.OutAttribute()> ByRef errore As String, ByVal utente As String, ByVal password As String, ByVal doc As VB56Webservice.ObviDexVelvizoCaricaDoc.Documento, ByVal bufferFile() As Byte) As System.Nullable(Of Integer) Implements VB56Webservice.ObviDexVelvizoCaricaDoc.ICaricaDocumenti.Carica
-            Return MyBase.Channel.Carica(errore, utente, password, doc, bufferFile)
-        End Function
-        
-        ''' <summary>
-        ''' errore and numProtocollo are both output only. Their values on entry are not sent, and
-        ''' numProtocollo is filled by the service.
-        ''' </summary>
-        Public Function CaricaFattura(<System.Runtime.InteropServices.OutAttribute()> ByRef errore As String, <System.Runtime.InteropServices.OutAttribute()> ByRef numProtocollo As String, ByVal utente As String, ByVal password As String, ByVal bufferFile() As Byte, ByVal fileName As String) As Boolean Implements VB56Webservice.ObviDexVelvizoCaricaDoc.ICaricaDocumenti.CaricaFattura
-            Return MyBase.Channel.CaricaFattura(errore, numProtocollo, utente, password, bufferFile, fileName)
-        End Function
-        
-        ''' <summary>
-        ''' Shorter overload without DataScadenza and Causale. The Nullable arguments may be passed
-        ''' as Nothing.
-        ''' </summary>
-        Public Function CaricaQuoteIscrittiRiscossiEregistrati(<System.Runtime.InteropServices.OutAttribute()> ByRef errore As String, ByVal utente As String, ByVal password As String, ByVal CodiceFiscale As String, ByVal DataVersamento As System.Nullable(Of Date), ByVal Importo As System.Nullable(Of Decimal), ByVal Anno As System.Nullable(Of Integer)) As Boolean Implements VB56Webservice.ObviDexVelvizoCaricaDoc.ICaricaDocumenti.CaricaQuoteIscrittiRiscossiEregistrati
-            Return MyBase.Channel.CaricaQuoteIscrittiRiscossiEregistrati(errore, utente, password, CodiceFiscale, DataVersamento, Importo, Anno)
-        End Function
-        
-        ''' <summary>
-        ''' Longer overload: DataScadenza and Causale follow Anno, in that order.
+        ''' DataScadenza and Causale follow Anno, in that order.
         ''' </summary>
         Public Function CaricaQuoteIscrittiRiscossiEregistrati(<System.Runtime.InteropServices.OutAttribute()> ByRef errore As String, ByVal utente As String, ByVal password As String, ByVal CodiceFiscale As String, ByVal DataVersamento As System.Nullable(Of Date), ByVal Importo As System.Nullable(Of Decimal), ByVal Anno As System.Nullable(Of Integer), ByVal DataScadenza As System.Nullable(Of Date), ByVal Causale As String) As Boolean Implements VB56Webservice.ObviDexVelvizoCaricaDoc.ICaricaDocumenti.CaricaQuoteIscrittiRiscossiEregistrati
             Return MyBase.Channel.CaricaQuoteIscrittiRiscossiEregistrati(errore, utente, password, CodiceFiscale, DataVersamento, Importo, Anno, DataScadenza, Causale)
