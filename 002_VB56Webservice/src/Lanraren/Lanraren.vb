@@ -54,5 +54,9 @@ Namespace Lanraren
         '''<remarks/>
         <System.Xml.Serialization.XmlEnumAttribute(":messageBoxId")>  _
         messageBoxId
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlEnumAttribute(":instanceTypeId")>  _
+        instanceTypeId
     End Enum
 End Namespace

@@ -61,6 +61,10 @@ Namespace Lanraren
         '''<remarks/>
         <System.Xml.Serialization.XmlEnumAttribute(":partitionPuid")>  _
         partitionPuid
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlEnumAttribute(":itemId")>  _
+        itemId
     End Enum
     
     '''<remarks/>
@@ -88,6 +92,10 @@ Namespace Lanraren
         '''<remarks/>
         <System.Xml.Serialization.XmlEnumAttribute(":valueString")>  _
         valueString
+        
+        '''<remarks/>
+        <System.Xml.Serialization.XmlEnumAttribute(":stringValue")>  _
+        stringValue
     End Enum
     
     '''<remarks/>
