@@ -15,6 +15,12 @@ Public Class StandInServices
         SyncLock mHosts
             If mHosts.Count > 0 Then Return
         End SyncLock
+        ' PagoPA (issue 5): PlugAndPay, GeneratorPdf, PagoDigitale.
+        Host(New PlugAndPayPaymentStandIn, GetType(IPlugAndPayPayment), HttpsBase & "WsPayment/DigitBusPayment.svc")
+        Host(New PlugAndPayFeedStandIn, GetType(IPlugAndPayFeed), HttpsBase & "Feed/DigitBusFeed.svc")
+        Host(New PlugAndPayDeliverStandIn, GetType(IPlugAndPayDeliver), HttpsBase & "Deliver/DigitBusDeliver.svc")
+        Host(New GeneratorPdfStandIn, GetType(VB56Webservice.Lorlavio.IGeneratorPdfBytes), HttpsBase & "GeneratorPdf/GeneratorPdf.svc")
+        Host(New PagoDigitaleStandIn, GetType(VB56Webservice.JalriLio.IPagoDigitaleService), HttpBase & "pagodigitale/PagoDigitaleService.svc")
     End Sub
 
     Public Shared Sub StopAll()
