@@ -2,7 +2,7 @@
 # Installs what a new machine lacks to build, run and test the project. Safe to run again.
 set -euo pipefail
 need=()
-for p in mono-complete xvfb xauth; do
+for p in mono-complete xvfb xauth fonts-dejavu-core; do
   dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
 done
 if [ ${#need[@]} -gt 0 ]; then
