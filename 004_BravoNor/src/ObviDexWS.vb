@@ -5,8 +5,6 @@ Imports VB56Webservice
 Imports System.ServiceModel
 
 <
-    System.Runtime.InteropServices.Guid("D6FD8D58-1769-4EB4-81CF-FA9523799684"),
-    System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None),
     Microsoft.VisualBasic.ComClass(ObviDexWS.ClassId, ObviDexWS.InterfaceId, ObviDexWS.EventsId)
 > Public Class ObviDexWS
 

@@ -35,6 +35,16 @@ Public Class Vb6const
 
 End Class
 
+''' <summary>
+''' Boolean facoltativo per i client VB6: eNothing = non indicato; eFalse ed eTrue valgono 0 e -1
+''' come False e True di VB6, quindi CBool li converte.
+''' </summary>
+Public Enum enNullableBoolean
+    eFalse = 0
+    eTrue = -1
+    eNothing = 1
+End Enum
+
 <System.Runtime.InteropServices.ComVisible(False)> _
 Module VeryCommonCommands
 
@@ -343,6 +353,18 @@ Public Class LanrarenWs_Utils_CustomSecurityTokenManager
         Return New LanrarenWs_Utils_CustomTokenSerializer(System.ServiceModel.Security.SecurityVersion.WSSecurity11)
     End Function
 End Class
+
+''' <summary>
+''' Serializzatore dei token WS-Security nella versione indicata.
+''' </summary>
+<System.Runtime.InteropServices.ComVisible(False)> _
+Public Class LanrarenWs_Utils_CustomTokenSerializer
+    Inherits WSSecurityTokenSerializer
+
+    Public Sub New(ByVal sv As SecurityVersion)
+        MyBase.New(sv)
+    End Sub
+End Class
 '**************************************************************************
 
 <System.Runtime.InteropServices.ComVisible(False)> _
@@ -366,6 +388,24 @@ Public Class WsXmBehaviorEditor
         newinspector.TagToRemove = Me.TagToRemove
 
         clientRuntime.MessageInspectors.Add(newinspector)
+    End Sub
+End Class
+
+''' <summary>
+''' Con LogXML: aggiunge al runtime client il WsXmlClientInspector, che scrive nel log richiesta e risposta.
+''' </summary>
+<System.Runtime.InteropServices.ComVisible(False)> _
+Public Class WsXmBehaviorInspector
+    Implements IEndpointBehavior
+
+    Public Sub Validate(ByVal endpoint As ServiceEndpoint) Implements IEndpointBehavior.Validate
+    End Sub
+    Public Sub AddBindingParameters(ByVal endpoint As ServiceEndpoint, ByVal bindingParameters As BindingParameterCollection) Implements IEndpointBehavior.AddBindingParameters
+    End Sub
+    Public Sub ApplyDispatchBehavior(ByVal endpoint As ServiceEndpoint, ByVal endpointDispatcher As EndpointDispatcher) Implements IEndpointBehavior.ApplyDispatchBehavior
+    End Sub
+    Public Sub ApplyClientBehavior(ByVal endpoint As ServiceEndpoint, ByVal clientRuntime As ClientRuntime) Implements IEndpointBehavior.ApplyClientBehavior
+        clientRuntime.MessageInspectors.Add(New WsXmlClientInspector)
     End Sub
 End Class
 

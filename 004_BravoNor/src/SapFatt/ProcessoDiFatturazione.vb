@@ -4,6 +4,116 @@ Imports System.ComponentModel
 
 Namespace SapFatt
 
+#Region "ProcessoDiFatturazione"
+''' <summary>
+''' Root of the invoicing document that SapWS.SendFatture sends: the header, then the supplier,
+''' withholding, customer and general ledger lines. Each list is a wrapper element with one item
+''' child per line, as in SapAnag.AnagraficaClienti; a list left as Nothing is omitted.
+''' </summary>
+<Serializable(), _
+System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.8.3928.0"), _
+System.Diagnostics.DebuggerStepThroughAttribute(), _
+System.ComponentModel.DesignerCategoryAttribute("code"), _
+System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True), _
+System.Xml.Serialization.XmlRootAttribute([Namespace]:="", IsNullable:=False), _
+Microsoft.VisualBasic.ComClass(ProcessoDiFatturazione.ClassId, ProcessoDiFatturazione.InterfaceId, ProcessoDiFatturazione.EventsId)> _
+Public Class ProcessoDiFatturazione
+
+    Public Const ClassId As String = "B563EAD6-EA73-4201-A80F-4D8C38D04D0A"
+    Public Const InterfaceId As String = "765BAF5D-D09D-4859-A70A-6962E4D7C6CA"
+    Public Const EventsId As String = "E9297584-84BE-4B56-8BCA-A1B241EB34DB"
+
+    Private testataField As ProcessoDiFatturazioneTestata
+    Private posizioneFornitoreField() As ProcessoDiFatturazionePosizioneFornitore
+    Private ritenutaField() As ProcessoDiFatturazioneRitenuta
+    Private posizioneClienteField() As ProcessoDiFatturazioneCliente
+    Private posizioneCogeField() As ProcessoDiFatturazioneCoge
+
+    <Runtime.InteropServices.DispId(1)> _
+    Public Property Testata() As ProcessoDiFatturazioneTestata
+        Get
+            Return Me.testataField
+        End Get
+        Set(value As ProcessoDiFatturazioneTestata)
+            Me.testataField = value
+        End Set
+    End Property
+
+    <Runtime.InteropServices.DispId(2)> _
+    <System.Xml.Serialization.XmlArrayItemAttribute("item", IsNullable:=False)> _
+    Public Property PosizioneFornitore() As ProcessoDiFatturazionePosizioneFornitore()
+        Get
+            Return Me.posizioneFornitoreField
+        End Get
+        Set(value As ProcessoDiFatturazionePosizioneFornitore())
+            Me.posizioneFornitoreField = value
+        End Set
+    End Property
+
+    <Runtime.InteropServices.DispId(3)> _
+    <System.Xml.Serialization.XmlArrayItemAttribute("item", IsNullable:=False)> _
+    Public Property Ritenuta() As ProcessoDiFatturazioneRitenuta()
+        Get
+            Return Me.ritenutaField
+        End Get
+        Set(value As ProcessoDiFatturazioneRitenuta())
+            Me.ritenutaField = value
+        End Set
+    End Property
+
+    <Runtime.InteropServices.DispId(4)> _
+    <System.Xml.Serialization.XmlArrayItemAttribute("item", IsNullable:=False)> _
+    Public Property PosizioneCliente() As ProcessoDiFatturazioneCliente()
+        Get
+            Return Me.posizioneClienteField
+        End Get
+        Set(value As ProcessoDiFatturazioneCliente())
+            Me.posizioneClienteField = value
+        End Set
+    End Property
+
+    <Runtime.InteropServices.DispId(5)> _
+    <System.Xml.Serialization.XmlArrayItemAttribute("item", IsNullable:=False)> _
+    Public Property PosizioneCoge() As ProcessoDiFatturazioneCoge()
+        Get
+            Return Me.posizioneCogeField
+        End Get
+        Set(value As ProcessoDiFatturazioneCoge())
+            Me.posizioneCogeField = value
+        End Set
+    End Property
+
+    <Runtime.InteropServices.DispId(201)> _
+    Public Sub AddPosizioneFornitoreItem(pItem As ProcessoDiFatturazionePosizioneFornitore)
+        AddItem(Me.posizioneFornitoreField, pItem)
+    End Sub
+
+    <Runtime.InteropServices.DispId(202)> _
+    Public Sub AddRitenutaItem(pItem As ProcessoDiFatturazioneRitenuta)
+        AddItem(Me.ritenutaField, pItem)
+    End Sub
+
+    <Runtime.InteropServices.DispId(203)> _
+    Public Sub AddPosizioneClienteItem(pItem As ProcessoDiFatturazioneCliente)
+        AddItem(Me.posizioneClienteField, pItem)
+    End Sub
+
+    <Runtime.InteropServices.DispId(204)> _
+    Public Sub AddPosizioneCogeItem(pItem As ProcessoDiFatturazioneCoge)
+        AddItem(Me.posizioneCogeField, pItem)
+    End Sub
+
+    ''' <summary>
+    ''' Appends pItem to the list, which grows by one (a list never filled is Nothing).
+    ''' </summary>
+    Private Shared Sub AddItem(Of T)(ByRef pList() As T, pItem As T)
+        Dim lNumOld As Integer = If(pList Is Nothing, 0, pList.Length)
+        ReDim Preserve pList(lNumOld)
+        pList(lNumOld) = pItem
+    End Sub
+End Class
+#End Region
+
 #Region "ProcessoDiFatturazioneTestata"
 ''' <summary>
 ''' Header of one invoicing document. No constructor is declared, so the implicit public
@@ -17,15 +127,12 @@ System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.8.3928.0"), _
 System.Diagnostics.DebuggerStepThroughAttribute(), _
 System.ComponentModel.DesignerCategoryAttribute("code"), _
 System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True), _
-Runtime.InteropServices.Guid("1DB29A83-A313-4ED0-B751-72B35FEC4C64"), _
-Runtime.InteropServices.ClassInterface(Runtime.InteropServices.ClassInterfaceType.None), _
 Microsoft.VisualBasic.ComClass("1DB29A83-A313-4ED0-B751-72B35FEC4C64", "6E20D861-06A3-420D-840D-55590CF44E8F", "E08C98AD-A56C-4103-95A1-49AC9E03AE92")> _
 Public Class ProcessoDiFatturazioneTestata
 
     ''' <summary>
-    ''' These three values must match the GUIDs in the ComClass attribute, and ClassId must also
-    ''' match the Guid attribute. Registered COM clients find the class and its interfaces by these
-    ''' IDs, so changing any of them breaks clients built against the current IDs.
+    ''' These three values must match the GUIDs in the ComClass attribute. Registered COM clients
+    ''' find the class and its interfaces by these IDs, so changing any of them breaks clients built against the current IDs.
     ''' </summary>
     Public Const ClassId As String = "1DB29A83-A313-4ED0-B751-72B35FEC4C64"
     Public Const InterfaceId As String = "6E20D861-06A3-420D-840D-55590CF44E8F"
@@ -176,13 +283,11 @@ System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.8.3928.0"), _
 System.Diagnostics.DebuggerStepThroughAttribute(), _
 System.ComponentModel.DesignerCategoryAttribute("code"), _
 System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True), _
-Runtime.InteropServices.Guid("D2E91031-3A2A-4A55-8A07-652E124CFAF9"), _
-Runtime.InteropServices.ClassInterface(Runtime.InteropServices.ClassInterfaceType.None), _
 Microsoft.VisualBasic.ComClass("D2E91031-3A2A-4A55-8A07-652E124CFAF9", "6CDBB1B9-4F75-40E7-A044-1CC8BD8F35B4", "0D0A9996-9D6B-4D57-8DF8-F078FA6C0755")> _
 Public Class ProcessoDiFatturazionePosizioneFornitore
 
     ''' <summary>
-    ''' Same rule as the header IDs: these must match the ComClass and Guid attributes above.
+    ''' Same rule as the header IDs: these must match the ComClass attribute above.
     ''' </summary>
     Public Const ClassId As String = "D2E91031-3A2A-4A55-8A07-652E124CFAF9"
     Public Const InterfaceId As String = "6CDBB1B9-4F75-40E7-A044-1CC8BD8F35B4"
@@ -372,13 +477,11 @@ System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.8.3928.0"), _
 System.Diagnostics.DebuggerStepThroughAttribute(), _
 System.ComponentModel.DesignerCategoryAttribute("code"), _
 System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True), _
-Runtime.InteropServices.Guid("E5C20968-F3FD-4143-86F2-8CDB37138291"), _
-Runtime.InteropServices.ClassInterface(Runtime.InteropServices.ClassInterfaceType.None), _
 Microsoft.VisualBasic.ComClass("E5C20968-F3FD-4143-86F2-8CDB37138291", "AD81E3D4-02E9-4CAF-870F-A3906DE55518", "B4E9AAE3-757C-45EA-94BD-4422FBB49683")> _
 Public Class ProcessoDiFatturazioneRitenuta
 
     ''' <summary>
-    ''' Must match the ComClass and Guid attributes of this class. Registered clients depend on
+    ''' Must match the ComClass attribute of this class. Registered clients depend on
     ''' these IDs.
     ''' </summary>
     Public Const ClassId As String = "E5C20968-F3FD-4143-86F2-8CDB37138291"
@@ -444,13 +547,11 @@ System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.8.3928.0"), _
 System.Diagnostics.DebuggerStepThroughAttribute(), _
 System.ComponentModel.DesignerCategoryAttribute("code"), _
 System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True), _
-Runtime.InteropServices.Guid("DFBEA743-E7BE-4D1E-B00A-72F43FF01028"), _
-Runtime.InteropServices.ClassInterface(Runtime.InteropServices.ClassInterfaceType.None), _
 Microsoft.VisualBasic.ComClass("DFBEA743-E7BE-4D1E-B00A-72F43FF01028", "3100A9AA-AAC0-4D85-A257-875D052502F6", "01762DB6-1DE5-401C-A02F-D93D207B96E4")> _
 Public Class ProcessoDiFatturazioneCliente
 
     ''' <summary>
-    ''' Must match the ComClass and Guid attributes of this class. Registered clients depend on
+    ''' Must match the ComClass attribute of this class. Registered clients depend on
     ''' these IDs.
     ''' </summary>
     Public Const ClassId As String = "DFBEA743-E7BE-4D1E-B00A-72F43FF01028"
@@ -628,13 +729,11 @@ System.CodeDom.Compiler.GeneratedCodeAttribute("xsd", "4.8.3928.0"), _
 System.Diagnostics.DebuggerStepThroughAttribute(), _
 System.ComponentModel.DesignerCategoryAttribute("code"), _
 System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=True), _
-Runtime.InteropServices.Guid("A7D6E632-0EE5-4B1E-A90D-2BDCE7061512"), _
-Runtime.InteropServices.ClassInterface(Runtime.InteropServices.ClassInterfaceType.None), _
 Microsoft.VisualBasic.ComClass("A7D6E632-0EE5-4B1E-A90D-2BDCE7061512", "806C32DC-1073-4838-8BCB-C895415700E2", "18874F8B-85C7-450A-899C-C938CB3E1D68")> _
 Public Class ProcessoDiFatturazioneCoge
 
     ''' <summary>
-    ''' Must match the ComClass and Guid attributes of this class. Registered clients depend on
+    ''' Must match the ComClass attribute of this class. Registered clients depend on
     ''' these IDs.
     ''' </summary>
     Public Const ClassId As String = "A7D6E632-0EE5-4B1E-A90D-2BDCE7061512"
