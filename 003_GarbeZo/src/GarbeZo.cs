@@ -11,8 +11,8 @@ namespace GarbeZo {
     [ComImport()]
     [Guid("0956F3FC-161B-4508-98E4-790B0964C22C")]
     [TypeLibType(TypeLibTypeFlags.FDispatchable)]
-    [InterfaceType(ComInterfaceType.InterfaceVelvoVoDispatch)]
-    public interface _DDorneVex
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    public interface _DMicroREI
     {
 
         // Methods:
@@ -174,7 +174,7 @@ namespace GarbeZo {
 
         /// <summary>
         /// The Async variants return as soon as the work has started. The result comes back later
-        /// through the matching event in _DDorneVexEvents, carrying an errId.
+        /// through the matching event in _DMicroREIEvents, carrying an errId.
         /// </summary>
         [DispId(107)]
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -342,8 +342,8 @@ namespace GarbeZo {
     [ComImport()]
     [Guid("E8B6B284-6DD8-4480-9F72-7A824FEF4E45")]
     [TypeLibType(TypeLibTypeFlags.FDispatchable)]
-    [InterfaceType(ComInterfaceType.InterfaceVelvoVoDispatch)]
-    public interface _DDorneVexEvents
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    public interface _DMicroREIEvents
     {
 
         // Methods:
@@ -390,21 +390,21 @@ namespace GarbeZo {
     /// handlers on the managed side.
     /// </summary>
     [ComVisible(false)]
-    public delegate void _DDorneVexEvents_AsyncOpenDoneEventHandler(int errId);
+    public delegate void _DMicroREIEvents_AsyncOpenDoneEventHandler(int errId);
 
     [ComVisible(false)]
-    public delegate void _DDorneVexEvents_AsyncCloseDoneEventHandler(int errId);
+    public delegate void _DMicroREIEvents_AsyncCloseDoneEventHandler(int errId);
 
     [ComVisible(false)]
-    public delegate void _DDorneVexEvents_AsyncEjectDoneEventHandler(int errId);
+    public delegate void _DMicroREIEvents_AsyncEjectDoneEventHandler(int errId);
 
     /// <summary>
-    /// Must match the DocumentAcquired signature in _DDorneVexEvents parameter for parameter.
+    /// Must match the DocumentAcquired signature in _DMicroREIEvents parameter for parameter.
     /// freeBitmapOnReturn is passed by reference, so a handler can write a value back to the
     /// control before returning.
     /// </summary>
     [ComVisible(false)]
-    public delegate void _DDorneVexEvents_DocumentAcquiredEventHandler(
+    public delegate void _DMicroREIEvents_DocumentAcquiredEventHandler(
                         int imgFrontHGlobal, 
                         int imgBackHGlobal, 
                         [MarshalAs(UnmanagedType.BStr)] string imgFrontFile, 

@@ -220,5 +220,9 @@ namespace GarbeZo
         public virtual extern int IsReiPdfOcrLoaded();
         [PreserveSig, MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x9e)]
         public virtual extern int IsRei2DBarcodeOcrEnabled();
+        public virtual extern event _DMicroREIEvents_AsyncOpenDoneEventHandler AsyncOpenDone;
+        public virtual extern event _DMicroREIEvents_AsyncCloseDoneEventHandler AsyncCloseDone;
+        public virtual extern event _DMicroREIEvents_AsyncEjectDoneEventHandler AsyncEjectDone;
+        public virtual extern event _DMicroREIEvents_DocumentAcquiredEventHandler DocumentAcquired;
     }
 }
