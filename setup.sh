@@ -5,6 +5,8 @@ need=()
 for p in mono-complete xvfb xauth; do
   dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
 done
+# scanner: pages drawn and read with System.Drawing (Mono's libgdiplus) and a TrueType font
+for p in libgdiplus fonts-dejavu-core; do dpkg -s "$p" >/dev/null 2>&1 || need+=("$p"); done
 if [ ${#need[@]} -gt 0 ]; then
   export DEBIAN_FRONTEND=noninteractive
   apt-get update -q
