@@ -51,8 +51,8 @@ Public Class PdfTests
             Dim page = doc.GetPage(1)
             Assert.Contains("Prot. 123/2024", page.Text)
             Assert.All(page.Letters, Sub(l)
-                                         Assert.True(l.GlyphRectangle.Left > page.Width / 2 AndAlso l.GlyphRectangle.Top < page.Height / 2)
-                                         Assert.True(l.GlyphRectangle.Right < page.Width)
+                                         Assert.True(l.BoundingBox.Left > page.Width / 2 AndAlso l.BoundingBox.Top < page.Height / 2)
+                                         Assert.True(l.BoundingBox.Right < page.Width)
                                      End Sub)
         End Using
     End Sub
@@ -67,11 +67,11 @@ Public Class PdfTests
             Dim page = doc.GetPage(1)
             Assert.Equal("COPIA", page.Text)
             Assert.Contains("Mono", page.Letters(0).FontName)
-            Dim rect = Assert.Single(page.ExperimentalAccess.Paths.Where(Function(p) p.IsFilled))
+            Dim rect = Assert.Single(page.Paths.Where(Function(p) p.IsFilled))
             Dim box = rect.GetBoundingRectangle().Value
             ' Behind the text, which starts 3 cm (1 margin + 2 offset) from the left edge.
             Assert.InRange(box.Left, 3 * 72 / 2.54 - 3, 3 * 72 / 2.54)
-            Assert.All(page.Letters, Sub(l) Assert.True(box.Contains(l.GlyphRectangle.Centroid)))
+            Assert.All(page.Letters, Sub(l) Assert.True(box.Contains(l.BoundingBox.Centroid)))
         End Using
     End Sub
 
