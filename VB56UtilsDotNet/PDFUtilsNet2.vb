@@ -116,7 +116,7 @@ End Class
 ''' Font per PDFsharp: sotto Windows quelli di sistema; altrove i DejaVu di Debian (fonts-dejavu-core),
 ''' Sans per ogni famiglia e Sans Mono per quelle a spaziatura fissa (Courier, Mono).
 ''' </summary>
-Friend Class DejaVuFontResolver
+Public Class DejaVuFontResolver
     Implements IFontResolver
 
     Private Const FontDir As String = "/usr/share/fonts/truetype/dejavu/"

@@ -139,6 +139,72 @@ Public Class LorlavioPagoPA
         End Set
     End Property
 
+    Private mUrlWsPayment_Test As String = "https://pos.integrazione.plugandpay.it/WsPayment/DigitBusPayment.svc"
+    <DispId(20)> _
+    Public Property UrlWsPayment_Test As String
+        Get
+            Return mUrlWsPayment_Test
+        End Get
+        Set(value As String)
+            mUrlWsPayment_Test = value
+        End Set
+    End Property
+
+    Private mUrlWsPayment_Produzione As String = "https://pos.plugandpay.it/Payment/DigitBusPayment.svc"
+    <DispId(21)> _
+    Public Property UrlWsPayment_Produzione As String
+        Get
+            Return mUrlWsPayment_Produzione
+        End Get
+        Set(value As String)
+            mUrlWsPayment_Produzione = value
+        End Set
+    End Property
+
+    Private mUrlWsDeliver_Test As String = "https://services.integrazione.plugandpay.it/Deliver/DigitBusDeliver.svc"
+    <DispId(22)> _
+    Public Property UrlWsDeliver_Test As String
+        Get
+            Return mUrlWsDeliver_Test
+        End Get
+        Set(value As String)
+            mUrlWsDeliver_Test = value
+        End Set
+    End Property
+
+    Private mUrlWsDeliver_Produzione As String = "https://services.plugandpay.it/Deliver/DigitBusDeliver.svc"
+    <DispId(23)> _
+    Public Property UrlWsDeliver_Produzione As String
+        Get
+            Return mUrlWsDeliver_Produzione
+        End Get
+        Set(value As String)
+            mUrlWsDeliver_Produzione = value
+        End Set
+    End Property
+
+    Private mUrlWsFeed_Test As String = "https://services.integrazione.plugandpay.it/Feed/DigitBusFeed.svc"
+    <DispId(24)> _
+    Public Property UrlWsFeed_Test As String
+        Get
+            Return mUrlWsFeed_Test
+        End Get
+        Set(value As String)
+            mUrlWsFeed_Test = value
+        End Set
+    End Property
+
+    Private mUrlWsFeed_Produzione As String = "https://services.plugandpay.it/Feed/DigitBusFeed.svc"
+    <DispId(25)> _
+    Public Property UrlWsFeed_Produzione As String
+        Get
+            Return mUrlWsFeed_Produzione
+        End Get
+        Set(value As String)
+            mUrlWsFeed_Produzione = value
+        End Set
+    End Property
+
 
 #End Region
 
@@ -178,9 +244,9 @@ Public Class LorlavioPagoPA
         ' UsaServerDiTest is read at each client creation, so switching it between calls moves
         ' the next call to the other server.
         If UsaServerDiTest Then
-            endpointAddress = New System.ServiceModel.EndpointAddress("https://pos.integrazione.plugandpay.it/WsPayment/DigitBusPayment.svc")
+            endpointAddress = New System.ServiceModel.EndpointAddress(UrlWsPayment_Test)
         Else
-            endpointAddress = New System.ServiceModel.EndpointAddress("https://pos.plugandpay.it/Payment/DigitBusPayment.svc")
+            endpointAddress = New System.ServiceModel.EndpointAddress(UrlWsPayment_Produzione)
         End If
 
         Dim client As New VB56Webservice.LorlaVioDigitBusPayment.PlugAndPayPaymentClient(BasicHttpBinding_LorlavioDigitBusPayment, endpointAddress)
@@ -219,9 +285,9 @@ Public Class LorlavioPagoPA
         Dim endpointAddress As System.ServiceModel.EndpointAddress
 
         If UsaServerDiTest Then
-            endpointAddress = New System.ServiceModel.EndpointAddress("https://services.integrazione.plugandpay.it/Deliver/DigitBusDeliver.svc")
+            endpointAddress = New System.ServiceModel.EndpointAddress(UrlWsDeliver_Test)
         Else
-            endpointAddress = New System.ServiceModel.EndpointAddress("https://services.plugandpay.it/Deliver/DigitBusDeliver.svc")
+            endpointAddress = New System.ServiceModel.EndpointAddress(UrlWsDeliver_Produzione)
         End If
 
         Dim client As New VB56Webservice.LorlaVioDigitBusDeliver.PlugAndPayDeliverClient(BasicHttpBinding_LorlavioDigitBusDeliver, endpointAddress)
@@ -257,9 +323,9 @@ Public Class LorlavioPagoPA
         Dim endpointAddress As System.ServiceModel.EndpointAddress
 
         If UsaServerDiTest Then
-            endpointAddress = New System.ServiceModel.EndpointAddress("https://services.integrazione.plugandpay.it/Feed/DigitBusFeed.svc")
+            endpointAddress = New System.ServiceModel.EndpointAddress(UrlWsFeed_Test)
         Else
-            endpointAddress = New System.ServiceModel.EndpointAddress("https://services.plugandpay.it/Feed/DigitBusFeed.svc")
+            endpointAddress = New System.ServiceModel.EndpointAddress(UrlWsFeed_Produzione)
         End If
 
         Dim client As New VB56Webservice.LorlaVioDigitBusFeed.PlugAndPayFeedClient(BasicHttpBinding_LorlavioDigitBusFeed, endpointAddress)

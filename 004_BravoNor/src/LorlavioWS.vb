@@ -91,6 +91,8 @@ Public Class LorlavioWS
     Private mLastErrorMessage As String
     Private mLastErrorDump As String
     Private mUsaServerDiTest As Boolean = False
+    Private mUrlWsTest As String = "https://generatorpdf.integrazione.plugandpay.it/GeneratorPdf.svc"
+    Private mUrlWsProduzione As String = "https://generatorpdf.plugandpay.it/GeneratorPdf.svc"
 
     Sub New()
     End Sub
@@ -134,9 +136,9 @@ Public Class LorlavioWS
         binding.ReaderQuotas.MaxArrayLength = 100000000
         Dim endpoint As EndpointAddress
         If UsaServerDiTest Then
-            endpoint = New EndpointAddress("https://generatorpdf.integrazione.plugandpay.it/GeneratorPdf.svc")
+            endpoint = New EndpointAddress(UrlWsTest)
         Else
-            endpoint = New EndpointAddress("https://generatorpdf.plugandpay.it/GeneratorPdf.svc")
+            endpoint = New EndpointAddress(UrlWsProduzione)
         End If
         Return New GeneratorPdfBytesClient(binding, endpoint)
     End Function
@@ -214,6 +216,24 @@ Public Class LorlavioWS
         End Get
         Set(ByVal value As Boolean)
             mUsaServerDiTest = value
+        End Set
+    End Property
+
+    Public Property UrlWsTest As String
+        Get
+            Return mUrlWsTest
+        End Get
+        Set(ByVal value As String)
+            mUrlWsTest = value
+        End Set
+    End Property
+
+    Public Property UrlWsProduzione As String
+        Get
+            Return mUrlWsProduzione
+        End Get
+        Set(ByVal value As String)
+            mUrlWsProduzione = value
         End Set
     End Property
 
