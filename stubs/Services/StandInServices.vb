@@ -7,6 +7,8 @@ Public Class StandInServices
     Public Const HttpBase As String = "http://127.0.0.1:8765/"
 
     Private Shared ReadOnly mHosts As New List(Of ServiceHost)
+    ' Document archive and protocol registers (ObviDexStandIn.vb, ZaldenoStandIn.vb, PelbelixStandIn.vb).
+    Public Shared ReadOnly ObviDex As New ObviDexStandIn, Zaldeno As New ZaldenoStandIn, Pelbelix As New PelbelixStandIn
 
     ''' <summary>
     ''' Starts every stand-in once; later calls do nothing.
@@ -14,6 +16,10 @@ Public Class StandInServices
     Public Shared Sub Start()
         SyncLock mHosts
             If mHosts.Count > 0 Then Return
+            Host(ObviDex, GetType(VB56Webservice.ObviDexPriveroScaricaDoc.IScaricaDocumenti), HttpsBase & "WCFGestioneDocumenti/ScaricaDocumenti.svc")
+            Host(ObviDex, GetType(ICaricaDocumentiStandIn), HttpsBase & "WCFGestioneDocumenti/CaricaDocumenti.svc")
+            Host(Zaldeno, GetType(IDocAreaProtoStandIn), HttpBase & "WSDocArea/DOCAREAproto.asmx")
+            Host(Pelbelix, GetType(IProtocolloStandIn), HttpBase & "Pelbelix/Protocollo.asmx")
         End SyncLock
     End Sub
 
