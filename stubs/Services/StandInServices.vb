@@ -7,6 +7,8 @@ Public Class StandInServices
     Public Const HttpBase As String = "http://127.0.0.1:8765/"
 
     Private Shared ReadOnly mHosts As New List(Of ServiceHost)
+    ' Document archive and protocol registers (ObviDexStandIn.vb, ZaldenoStandIn.vb, PelbelixStandIn.vb).
+    Public Shared ReadOnly ObviDex As New ObviDexStandIn, Zaldeno As New ZaldenoStandIn, Pelbelix As New PelbelixStandIn
 
     ''' <summary>
     ''' Starts every stand-in once; later calls do nothing.
@@ -14,13 +16,17 @@ Public Class StandInServices
     Public Shared Sub Start()
         SyncLock mHosts
             If mHosts.Count > 0 Then Return
+            Host(ObviDex, GetType(VB56Webservice.ObviDexPriveroScaricaDoc.IScaricaDocumenti), HttpsBase & "WCFGestioneDocumenti/ScaricaDocumenti.svc")
+            Host(ObviDex, GetType(ICaricaDocumentiStandIn), HttpsBase & "WCFGestioneDocumenti/CaricaDocumenti.svc")
+            Host(Zaldeno, GetType(IDocAreaProtoStandIn), HttpBase & "WSDocArea/DOCAREAproto.asmx")
+            Host(Pelbelix, GetType(IProtocolloStandIn), HttpBase & "Pelbelix/Protocollo.asmx")
+            ' PagoPA: PlugAndPay, GeneratorPdf, PagoDigitale.
+            Host(New PlugAndPayPaymentStandIn, GetType(IPlugAndPayPayment), HttpsBase & "WsPayment/DigitBusPayment.svc")
+            Host(New PlugAndPayFeedStandIn, GetType(IPlugAndPayFeed), HttpsBase & "Feed/DigitBusFeed.svc")
+            Host(New PlugAndPayDeliverStandIn, GetType(IPlugAndPayDeliver), HttpsBase & "Deliver/DigitBusDeliver.svc")
+            Host(New GeneratorPdfStandIn, GetType(VB56Webservice.Lorlavio.IGeneratorPdfBytes), HttpsBase & "GeneratorPdf/GeneratorPdf.svc")
+            Host(New PagoDigitaleStandIn, GetType(VB56Webservice.JalriLio.IPagoDigitaleService), HttpBase & "pagodigitale/PagoDigitaleService.svc")
         End SyncLock
-        ' PagoPA (issue 5): PlugAndPay, GeneratorPdf, PagoDigitale.
-        Host(New PlugAndPayPaymentStandIn, GetType(IPlugAndPayPayment), HttpsBase & "WsPayment/DigitBusPayment.svc")
-        Host(New PlugAndPayFeedStandIn, GetType(IPlugAndPayFeed), HttpsBase & "Feed/DigitBusFeed.svc")
-        Host(New PlugAndPayDeliverStandIn, GetType(IPlugAndPayDeliver), HttpsBase & "Deliver/DigitBusDeliver.svc")
-        Host(New GeneratorPdfStandIn, GetType(VB56Webservice.Lorlavio.IGeneratorPdfBytes), HttpsBase & "GeneratorPdf/GeneratorPdf.svc")
-        Host(New PagoDigitaleStandIn, GetType(VB56Webservice.JalriLio.IPagoDigitaleService), HttpBase & "pagodigitale/PagoDigitaleService.svc")
     End Sub
 
     Public Shared Sub StopAll()
