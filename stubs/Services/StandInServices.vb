@@ -14,13 +14,25 @@ Public Class StandInServices
 
     Private Shared ReadOnly mHosts As New List(Of ServiceHost)
     Private Shared ReadOnly mHttpStandIns As New List(Of HttpStandIn)
+    ' Document archive and protocol registers (ObviDexStandIn.vb, ZaldenoStandIn.vb, PelbelixStandIn.vb).
+    Public Shared ReadOnly ObviDex As New ObviDexStandIn, Zaldeno As New ZaldenoStandIn, Pelbelix As New PelbelixStandIn
 
     ''' <summary>
     ''' Starts every stand-in once; later calls do nothing.
     ''' </summary>
     Public Shared Sub Start()
         SyncLock mHosts
-            If mHosts.Count > 0 OrElse mHttpStandIns.Count > 0 Then Return
+            If mHosts.Count > 0 Then Return
+            Host(ObviDex, GetType(VB56Webservice.ObviDexPriveroScaricaDoc.IScaricaDocumenti), HttpsBase & "WCFGestioneDocumenti/ScaricaDocumenti.svc")
+            Host(ObviDex, GetType(ICaricaDocumentiStandIn), HttpsBase & "WCFGestioneDocumenti/CaricaDocumenti.svc")
+            Host(Zaldeno, GetType(IDocAreaProtoStandIn), HttpBase & "WSDocArea/DOCAREAproto.asmx")
+            Host(Pelbelix, GetType(IProtocolloStandIn), HttpBase & "Pelbelix/Protocollo.asmx")
+            ' PagoPA: PlugAndPay, GeneratorPdf, PagoDigitale.
+            Host(New PlugAndPayPaymentStandIn, GetType(IPlugAndPayPayment), HttpsBase & "WsPayment/DigitBusPayment.svc")
+            Host(New PlugAndPayFeedStandIn, GetType(IPlugAndPayFeed), HttpsBase & "Feed/DigitBusFeed.svc")
+            Host(New PlugAndPayDeliverStandIn, GetType(IPlugAndPayDeliver), HttpsBase & "Deliver/DigitBusDeliver.svc")
+            Host(New GeneratorPdfStandIn, GetType(VB56Webservice.Lorlavio.IGeneratorPdfBytes), HttpsBase & "GeneratorPdf/GeneratorPdf.svc")
+            Host(New PagoDigitaleStandIn, GetType(VB56Webservice.JalriLio.IPagoDigitaleService), HttpBase & "pagodigitale/PagoDigitaleService.svc")
             Sap = New SapStandIn
             Sap.Start(SapBase)
             Keycloak = New KeycloakStandIn
