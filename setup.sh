@@ -10,3 +10,48 @@ if [ ${#need[@]} -gt 0 ]; then
   apt-get update -q
   apt-get install -y -q --no-install-recommends "${need[@]}"
 fi
+
+# Mail and FTP servers for the mail/FTP/crypto tests, on loopback only: dovecot (IMAP 143, POP3 110),
+# OpenSMTPD (SMTP 25) delivering into the same Maildir, vsftpd (FTP 21). Test user: bravotest / bravotest.
+need=()
+for p in dovecot-imapd dovecot-pop3d opensmtpd vsftpd; do
+  dpkg -s "$p" >/dev/null 2>&1 || need+=("$p")
+done
+if [ ${#need[@]} -gt 0 ]; then
+  export DEBIAN_FRONTEND=noninteractive
+  apt-get update -q
+  apt-get install -y -q --no-install-recommends "${need[@]}"
+fi
+id bravotest >/dev/null 2>&1 || useradd -m -s /bin/bash bravotest
+echo 'bravotest:bravotest' | chpasswd
+cat > /etc/dovecot/local.conf <<'CONF'
+protocols = imap pop3
+listen = 127.0.0.1
+ssl = no
+disable_plaintext_auth = no
+mail_location = maildir:~/Maildir
+CONF
+cat > /etc/smtpd.conf <<'CONF'
+listen on 127.0.0.1 port 25
+action "local" maildir
+match from local for local action "local"
+CONF
+cat > /etc/vsftpd-bravonor.conf <<'CONF'
+listen=YES
+listen_address=127.0.0.1
+background=YES
+anonymous_enable=NO
+local_enable=YES
+write_enable=YES
+local_umask=022
+pasv_enable=YES
+pasv_min_port=40000
+pasv_max_port=40100
+seccomp_sandbox=NO
+secure_chroot_dir=/var/run/vsftpd/empty
+pam_service_name=vsftpd
+CONF
+mkdir -p /var/run/vsftpd/empty
+pidof dovecot >/dev/null || dovecot
+pidof smtpd >/dev/null || smtpd
+pidof vsftpd >/dev/null || vsftpd /etc/vsftpd-bravonor.conf
