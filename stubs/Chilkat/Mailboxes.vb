@@ -16,37 +16,54 @@ Public Class Mailboxes
     Public Sub Dispose() Implements IDisposable.Dispose
     End Sub
 
-    Public ReadOnly Property Count As Integer  ' MAIN list IMAP folders (result container)
+    Friend ReadOnly Nomi As New List(Of String)
+    Friend ReadOnly Flags As New List(Of List(Of String))
+
+    Public ReadOnly Property Count As Integer
         Get
-            Return Nothing
+            Return Nomi.Count
         End Get
     End Property
-    Public Function GetFlags(index As Integer) As String  ' REAL 
-        Return es.NonSupportato(Of String)()
-    End Function
-    Public Function GetMailboxIndex(mbxName As String) As Integer  ' REAL 
-        Return es.NonSupportato(Of Integer)()
-    End Function
-    Public Function GetName(index As Integer) As String  ' MAIN list IMAP folders (result container)
-        Return es.NonSupportato(Of String)()
-    End Function
-    Public Function GetNthFlag(index As Integer, flagIndex As Integer) As String  ' REAL 
-        Return es.NonSupportato(Of String)()
-    End Function
-    Public Function GetNumFlags(index As Integer) As Integer  ' REAL 
-        Return es.NonSupportato(Of Integer)()
-    End Function
-    Public Function HasFlag(index As Integer, flagName As String) As Boolean  ' REAL 
-        Return es.NonSupportato(Of Boolean)()
-    End Function
-    Public Function HasInferiors(index As Integer) As Boolean  ' REAL 
-        Return es.NonSupportato(Of Boolean)()
-    End Function
-    Public Function IsMarked(index As Integer) As Boolean  ' REAL 
-        Return es.NonSupportato(Of Boolean)()
-    End Function
-    Public Function IsSelectable(index As Integer) As Boolean  ' REAL 
-        Return es.NonSupportato(Of Boolean)()
+
+    Private Function FlagsDi(index As Integer) As List(Of String)
+        Return If(index >= 0 AndAlso index < Flags.Count, Flags(index), New List(Of String))
     End Function
 
+    Public Function GetFlags(index As Integer) As String
+        Return String.Join(" ", FlagsDi(index))
+    End Function
+
+    Public Function GetMailboxIndex(mbxName As String) As Integer
+        Return Nomi.IndexOf(mbxName)
+    End Function
+
+    Public Function GetName(index As Integer) As String
+        es.Successo = index >= 0 AndAlso index < Nomi.Count
+        Return If(es.Successo, Nomi(index), Nothing)
+    End Function
+
+    Public Function GetNthFlag(index As Integer, flagIndex As Integer) As String
+        Dim f = FlagsDi(index)
+        Return If(flagIndex >= 0 AndAlso flagIndex < f.Count, f(flagIndex), Nothing)
+    End Function
+
+    Public Function GetNumFlags(index As Integer) As Integer
+        Return FlagsDi(index).Count
+    End Function
+
+    Public Function HasFlag(index As Integer, flagName As String) As Boolean
+        Return FlagsDi(index).Any(Function(f) String.Equals(f.TrimStart("\"c), flagName.TrimStart("\"c), StringComparison.OrdinalIgnoreCase))
+    End Function
+
+    Public Function HasInferiors(index As Integer) As Boolean
+        Return Not HasFlag(index, "\Noinferiors")
+    End Function
+
+    Public Function IsMarked(index As Integer) As Boolean
+        Return HasFlag(index, "\Marked")
+    End Function
+
+    Public Function IsSelectable(index As Integer) As Boolean
+        Return Not HasFlag(index, "\Noselect") AndAlso Not HasFlag(index, "\NonExistent")
+    End Function
 End Class
