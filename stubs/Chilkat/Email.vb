@@ -79,6 +79,8 @@ Public Class Email
     Private eraReport As Boolean
     Friend UidlLetto As String
     Friend ImapUid As Integer = -1
+    Friend ImapSize As Integer
+    Friend ImapFlags As New List(Of String)
 
     Public Sub New()
         msg = New MimeMessage()

@@ -214,4 +214,91 @@ Namespace Global.ChilkatInterno
         End Function
     End Module
 
+    ''' <summary>Connection settings that MailMan and Imap share: proxies, timeouts, TLS, local address.</summary>
+    Friend Class Rete
+        Public SocksHostname, SocksUsername, SocksPassword As String
+        Public SocksPort, SocksVersion As Integer
+        Public HttpProxyHostname, HttpProxyUsername, HttpProxyPassword, HttpProxyAuthMethod As String
+        Public HttpProxyPort As Integer
+        Public ConnectTimeout, ReadTimeout As Integer
+        Public RequireSslCertVerify As Boolean
+        Public SslProtocol, ClientIpAddress, TlsPinSet As String
+        Public CertVerificato As Boolean
+
+        Public Shared Function Sicurezza(ssl As Boolean, startTls As Boolean, seDisponibile As Boolean) As MailKit.Security.SecureSocketOptions
+            If ssl Then Return MailKit.Security.SecureSocketOptions.SslOnConnect
+            If startTls Then Return MailKit.Security.SecureSocketOptions.StartTls
+            If seDisponibile Then Return MailKit.Security.SecureSocketOptions.StartTlsWhenAvailable
+            Return MailKit.Security.SecureSocketOptions.None
+        End Function
+
+        Public Sub Connetti(client As MailKit.MailService, host As String, porta As Integer, opzioni As MailKit.Security.SecureSocketOptions)
+            If String.IsNullOrEmpty(host) Then Throw New ArgumentException("no hostname given.")
+            If Not String.IsNullOrEmpty(TlsPinSet) Then Throw New NotSupportedException("TLS pinning (TlsPinSet) is not supported by this replacement of the Chilkat library.")
+            If Not String.IsNullOrEmpty(HttpProxyAuthMethod) AndAlso Not HttpProxyAuthMethod.Equals("basic", StringComparison.OrdinalIgnoreCase) Then Throw New NotSupportedException("HTTP proxy authentication " & HttpProxyAuthMethod & " is not supported by this replacement of the Chilkat library.")
+            Dim credenziali = Function(u As String, p As String) If(String.IsNullOrEmpty(u), Nothing, New Net.NetworkCredential(u, p))
+            If Not String.IsNullOrEmpty(SocksHostname) Then
+                If SocksVersion = 4 Then
+                    client.ProxyClient = New MailKit.Net.Proxy.Socks4aClient(SocksHostname, SocksPort, credenziali(SocksUsername, SocksPassword))
+                Else
+                    client.ProxyClient = New MailKit.Net.Proxy.Socks5Client(SocksHostname, SocksPort, credenziali(SocksUsername, SocksPassword))
+                End If
+            ElseIf Not String.IsNullOrEmpty(HttpProxyHostname) Then
+                client.ProxyClient = New MailKit.Net.Proxy.HttpProxyClient(HttpProxyHostname, HttpProxyPort, credenziali(HttpProxyUsername, HttpProxyPassword))
+            End If
+            CertVerificato = False
+            client.ServerCertificateValidationCallback = Function(mittente, cert, catena, errori)
+                                                             CertVerificato = errori = Net.Security.SslPolicyErrors.None
+                                                             Return CertVerificato OrElse Not RequireSslCertVerify
+                                                         End Function
+            If Not String.IsNullOrEmpty(SslProtocol) AndAlso SslProtocol.Contains("1.") Then
+                Dim versioni As Security.Authentication.SslProtocols = 0
+                If SslProtocol.Contains("1.0") Then versioni = versioni Or Security.Authentication.SslProtocols.Tls
+                If SslProtocol.Contains("1.1") Then versioni = versioni Or Security.Authentication.SslProtocols.Tls11
+                If SslProtocol.Contains("1.2") Then versioni = versioni Or Security.Authentication.SslProtocols.Tls12
+                If SslProtocol.Contains("1.3") Then versioni = versioni Or Security.Authentication.SslProtocols.Tls13
+                client.SslProtocols = versioni
+            End If
+            If Not String.IsNullOrEmpty(ClientIpAddress) Then client.LocalEndPoint = New Net.IPEndPoint(Net.IPAddress.Parse(ClientIpAddress), 0)
+            client.Timeout = If(ConnectTimeout > 0, ConnectTimeout * 1000, -1)
+            client.Connect(host, porta, opzioni)
+            client.Timeout = If(ReadTimeout > 0, ReadTimeout * 1000, -1)
+        End Sub
+
+        ''' <summary>The reason number of a failed connect: 1 no host, 2 host not found, 6 timeout, 7 refused, 99 other.</summary>
+        Public Shared Function Motivo(ex As Exception) As Integer
+            If TypeOf ex Is ArgumentException Then Return 1
+            Dim s = TryCast(If(TryCast(ex, Net.Sockets.SocketException), ex.InnerException), Net.Sockets.SocketException)
+            If s IsNot Nothing Then
+                Select Case s.SocketErrorCode
+                    Case Net.Sockets.SocketError.HostNotFound, Net.Sockets.SocketError.NoData
+                        Return 2
+                    Case Net.Sockets.SocketError.TimedOut
+                        Return 6
+                    Case Net.Sockets.SocketError.ConnectionRefused
+                        Return 7
+                End Select
+            End If
+            If TypeOf ex Is TimeoutException Then Return 6
+            Return 99
+        End Function
+    End Class
+
+    ''' <summary>A protocol log kept in memory (SmtpSessionLog, Pop3SessionLog, SessionLog).</summary>
+    Friend Class Registro
+        Public ReadOnly Flusso As New MemoryStream()
+
+        Public Function Logger() As MailKit.ProtocolLogger
+            Return New MailKit.ProtocolLogger(Flusso, True)
+        End Function
+
+        Public Overrides Function ToString() As String
+            Return Encoding.UTF8.GetString(Flusso.ToArray())
+        End Function
+
+        Public Sub Svuota()
+            Flusso.SetLength(0)
+        End Sub
+    End Class
+
 End Namespace
