@@ -124,7 +124,7 @@ Public Class MailMan
     Private _pop3SessionId As Integer
     Private retePop, reteSmtp As New Rete()
 
-    Private Function Rete() As Rete
+    Private Function NuovaRete() As Rete
         Return New Rete With {.SocksHostname = SocksHostname, .SocksPort = SocksPort, .SocksUsername = SocksUsername, .SocksPassword = SocksPassword, .SocksVersion = SocksVersion,
             .HttpProxyHostname = HttpProxyHostname, .HttpProxyPort = HttpProxyPort, .HttpProxyUsername = HttpProxyUsername, .HttpProxyPassword = HttpProxyPassword, .HttpProxyAuthMethod = HttpProxyAuthMethod,
             .ConnectTimeout = ConnectTimeout, .ReadTimeout = ReadTimeout, .RequireSslCertVerify = RequireSslCertVerify, .SslProtocol = SslProtocol, .ClientIpAddress = ClientIpAddress, .TlsPinSet = TlsPinSet}
@@ -333,7 +333,7 @@ Public Class MailMan
         If DsnRet.Equals("HDRS", StringComparison.OrdinalIgnoreCase) Then smtp.DeliveryStatusNotificationType = DeliveryStatusNotificationType.HeadersOnly
         If DsnRet.Equals("FULL", StringComparison.OrdinalIgnoreCase) Then smtp.DeliveryStatusNotificationType = DeliveryStatusNotificationType.Full
         Try
-            reteSmtp = Rete()
+            reteSmtp = NuovaRete()
             reteSmtp.Connetti(smtp, SmtpHost, SmtpPort, Rete.Sicurezza(SmtpSsl, StartTLS, StartTLSifPossible))
             _connectFailReason = 0
             _lastSmtpStatus = 220
@@ -510,7 +510,7 @@ Public Class MailMan
         If pop IsNot Nothing AndAlso pop.IsConnected Then Return
         pop = New Pop3Client(logPop.Logger())
         Try
-            retePop = Rete()
+            retePop = NuovaRete()
             retePop.Connetti(pop, MailHost, MailPort, Rete.Sicurezza(PopSsl, Pop3Stls, False))
             _connectFailReason = 0
         Catch ex As Exception
