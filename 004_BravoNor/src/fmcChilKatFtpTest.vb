@@ -33,7 +33,7 @@ Public Class fmcChilKatFtpTest
             mailman.GetFile(remoteFile, content)
 
             Dim r As Boolean
-            r = mailman.GetFile(content, remoteFile)
+            r = mailman.PutFile(content, remoteFile)
 
 
             If r = False Then Exit Sub
