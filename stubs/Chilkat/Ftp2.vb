@@ -374,6 +374,7 @@ Public Class Ftp2
         c.DataConnectionEncryption = Not DataProtection.Equals("clear", StringComparison.OrdinalIgnoreCase)
         c.DataConnectionType = If(Passive, If(UseEpsv, FtpDataConnectionType.EPSV, If(PassiveUseHostAddr, FtpDataConnectionType.PASVUSE, FtpDataConnectionType.PASV)), FtpDataConnectionType.PORT)
         If ActivePortRangeStart > 0 AndAlso ActivePortRangeEnd >= ActivePortRangeStart Then c.ActivePorts = Enumerable.Range(ActivePortRangeStart, ActivePortRangeEnd - ActivePortRangeStart + 1).ToList()
+        c.SanitizeTraversal = False
         c.ConnectTimeout = ConnectTimeout * 1000
         c.ReadTimeout = ReadTimeout * 1000
         c.DataConnectionConnectTimeout = ConnectTimeout * 1000
