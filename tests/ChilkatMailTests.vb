@@ -1,5 +1,9 @@
 ' Mail jobs through the Chilkat wrappers as a VB6 caller uses them (CreateObject, late binding), against
 ' the loopback servers that setup.sh starts: OpenSMTPD (25), dovecot IMAP (143) and POP3 (110), user bravotest.
+' CreateObject under Mono fails now and then ("Cannot create ActiveX component") while another thread
+' runs it too, so the test classes run one after the other.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 <Collection("Chilkat servers")>
 Public Class ChilkatMailTests
     Const Host = "127.0.0.1"
