@@ -1,63 +1,7 @@
 ' Replacement of Chilkat.Csv for the BravoNor wrappers: a CSV grid in memory (own code). See Supporto.vb.
 Public Class Csv
+    Inherits ChilkatInterno.Componente
     Implements IDisposable
-
-    Private ReadOnly es As New Esito()
-
-    Public Property LastMethodSuccess As Boolean
-        Get
-            Return es.Successo
-        End Get
-        Set(value As Boolean)
-            es.Successo = value
-        End Set
-    End Property
-
-    Public ReadOnly Property LastErrorText As String
-        Get
-            Return es.Testo
-        End Get
-    End Property
-
-    Public ReadOnly Property LastErrorHtml As String
-        Get
-            Return es.Html
-        End Get
-    End Property
-
-    Public ReadOnly Property LastErrorXml As String
-        Get
-            Return es.Xml
-        End Get
-    End Property
-
-    Public Property DebugLogFilePath As String
-        Get
-            Return es.DebugLogFilePath
-        End Get
-        Set(value As String)
-            es.DebugLogFilePath = value
-        End Set
-    End Property
-
-    Public Property VerboseLogging As Boolean
-        Get
-            Return es.VerboseLogging
-        End Get
-        Set(value As Boolean)
-            es.VerboseLogging = value
-        End Set
-    End Property
-
-    Public ReadOnly Property Version As String
-        Get
-            Return Esito.Versione
-        End Get
-    End Property
-
-    Public Function SaveLastError(path As String) As Boolean
-        Return es.SalvaErrore(path)
-    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
     End Sub
