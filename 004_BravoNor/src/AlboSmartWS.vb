@@ -928,6 +928,7 @@ Public Class AlboSmartWS
             If (pRequestBody IsNot Nothing) AndAlso (pRequestBody.Trim.Length > 0) Then
                 ' The request stream is opened only for a non-blank body, because GET and DELETE
                 ' get "" from their wrappers. A whitespace-only body is logged above but not sent.
+                request.ContentType = "application/json"
                 Using writer = request.GetRequestStream()
                     ' Encoding.UTF8.GetBytes writes no byte order mark, so the body starts with
                     ' the JSON text itself.

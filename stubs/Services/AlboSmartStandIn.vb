@@ -118,6 +118,10 @@ Public Class AlboSmartBackEndStandIn
             Return
         End If
 
+        If pCtx.Request.HttpMethod = "POST" AndAlso Not If(pCtx.Request.ContentType, "").StartsWith("application/json") Then
+            Reply(pCtx, 415, "application/json", Errore("a JSON body needs Content-Type application/json"))
+            Return
+        End If
         Dim body As String = ReadBody(pCtx)
         Dim esito As KeyValuePair(Of Integer, String)
         SyncLock mDati
