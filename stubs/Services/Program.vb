@@ -1,11 +1,17 @@
-' Stand-in services program (not the real services): runs every stand-in of StandInServices on
-' loopback until an empty line (or the end of input). "paga <codice ente> <numero avviso o IUV>"
-' marks a PagoPA position paid now, as the payment page of the real service would.
+' Stand-in services program (not the real services): runs every stand-in of StandInServices
+' until an empty line (or the end of input). "paga <codice ente> <numero avviso o IUV>"
+' marks a PagoPA position paid now, as the payment page of the real service would; "posizione <anno>
+' <codice riferimento> <codice fiscale> <importo> <denominazione>" puts a debt position in the
+' PagoDigitale register, as the real register holds its members' positions.
+Imports System.Globalization
+Imports VB56Webservice.JalriLio
+
 Module Program
     Sub Main()
         StandInServices.Start()
         Console.WriteLine("Stand-in services on " & StandInServices.HttpsBase & ", " & StandInServices.HttpBase & ", " & StandInServices.SapBase & " and " & StandInServices.AlboSmartBase)
-        Console.WriteLine("Press Enter to stop; paga <codice ente> <numero avviso o IUV> marks a PagoPA position paid.")
+        Console.WriteLine("Press Enter to stop; paga <codice ente> <numero avviso o IUV> marks a PagoPA position paid;")
+        Console.WriteLine("posizione <anno> <codice riferimento> <codice fiscale> <importo> <denominazione> puts a debt position in the register.")
         Dim riga As String = Console.ReadLine()
         Do While Not String.IsNullOrWhiteSpace(riga)
             Dim parti() As String = riga.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
@@ -13,6 +19,8 @@ Module Program
                 If parti.Length = 3 AndAlso parti(0) = "paga" Then
                     PlugAndPayArchivio.SegnaPagata(parti(1), parti(2), Now)
                     Console.WriteLine("Pagata: " & parti(2))
+                ElseIf parti.Length > 0 AndAlso parti(0) = "posizione" Then
+                    AggiungiPosizione(riga.Split(New Char() {" "c}, 6, StringSplitOptions.RemoveEmptyEntries))
                 Else
                     Console.WriteLine("Comando sconosciuto: " & riga)
                 End If
@@ -22,5 +30,20 @@ Module Program
             riga = Console.ReadLine()
         Loop
         StandInServices.StopAll()
+    End Sub
+
+    Private Sub AggiungiPosizione(ByVal parti() As String)
+        Dim anno As Integer, importo As Decimal
+        If parti.Length < 6 Then
+            Console.WriteLine("Uso: posizione <anno> <codice riferimento> <codice fiscale> <importo> <denominazione>")
+        ElseIf Not Integer.TryParse(parti(1), NumberStyles.Integer, CultureInfo.InvariantCulture, anno) Then
+            Console.WriteLine("Anno non valido: " & parti(1))
+        ElseIf Not Decimal.TryParse(parti(4), NumberStyles.AllowDecimalPoint, CultureInfo.InvariantCulture, importo) Then
+            Console.WriteLine("Importo non valido: " & parti(4))
+        Else
+            PagoDigitaleStandIn.AggiungiPosizione(New PosizioniDebitorie With {.Anno = anno, .CodiceRiferimento = parti(2),
+                .CodiceFiscale = parti(3), .Importo = importo, .Denominazione = parti(5).Trim()})
+            Console.WriteLine("Posizione " & parti(2) & " messa nel registro " & anno & ": " & parti(5).Trim() & ", " & importo.ToString(CultureInfo.InvariantCulture) & " euro")
+        End If
     End Sub
 End Module
