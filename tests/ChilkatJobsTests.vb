@@ -217,10 +217,16 @@ Public Class ChilkatJobsTests
             Assert.DoesNotContain("x=1", testo)
 
             Assert.True(mht.UnpackMHT(percorso, d, "index.html", "parti"), mht.LastErrorText)
+            Assert.Equal({"logo.png", "stile.css"}, Directory.GetFiles(Path.Combine(d, "parti")).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
             Assert.Equal(immagine, File.ReadAllBytes(Path.Combine(d, "parti", "logo.png")))
             Assert.Equal("body{color:red}", File.ReadAllText(Path.Combine(d, "parti", "stile.css")))
             Dim html = File.ReadAllText(Path.Combine(d, "index.html"))
             Assert.Contains("src=""parti/logo.png""", html)
+
+            File.WriteAllBytes(Path.Combine(d, "c.png"), immagine)
+            Dim eml As String = mht.HtmlToEML("<html><body><img src=""" & Path.Combine(d, "manca.png") & """><img src=""" & Path.Combine(d, "c.png") & """></body></html>")
+            Assert.True(eml <> "", mht.LastErrorText)
+            Assert.Single(Text.RegularExpressions.Regex.Matches(eml, "Content-Type: image/png"))
 
             Assert.False(mht.GetAndSaveMHT("http://127.0.0.1:" & porta & "/manca.html", percorso))
             Assert.NotEqual("", CStr(mht.LastErrorText))

@@ -156,6 +156,8 @@ Public Class Mht
                     dati = Leggi(assoluto)
                 Catch ex As System.Net.WebException
                     Continue For
+                Catch ex As IOException
+                    Continue For
                 End Try
                 parte = New MimePart(MimeTypes.GetMimeType(assoluto.AbsolutePath)) With {
                     .Content = New MimeContent(New MemoryStream(dati)), .ContentTransferEncoding = ContentEncoding.Base64, .ContentLocation = assoluto}
@@ -167,7 +169,6 @@ Public Class Mht
         Next
         Dim radice As New TextPart("html") With {.ContentLocation = base}
         radice.SetText(Encoding.UTF8, doc.DocumentNode.OuterHtml)
-        correlate.Insert(0, radice)
         correlate.Root = radice
         Dim messaggio As New MimeMessage()
         Dim titolo = doc.DocumentNode.SelectSingleNode("//title")
