@@ -22,6 +22,7 @@ Public Class Imap
     Private client As ImapClient
     Private cartella As ImapFolder
     Private ReadOnly registro As New Registro()
+    Private capacita As String = ""
     Private rete As New Rete()
     Private _loggedInUser As String = ""
     Private _connectedToHost As String = ""
@@ -250,9 +251,17 @@ Public Class Imap
         Return es.Fai(Sub() Cliente().NoOp())
     End Function
 
+    ''' <summary>The capability words the server last announced, as it wrote them (from the protocol log, or kept when the log was cleared).</summary>
+    Private Function CapacitaAnnunciate() As String
+        Dim trovate = System.Text.RegularExpressions.Regex.Matches(registro.ToString(), "^S: (?:\* CAPABILITY |.*\[CAPABILITY )([^\]\r\n]*)", System.Text.RegularExpressions.RegexOptions.Multiline)
+        Return If(trovate.Count = 0, capacita, trovate(trovate.Count - 1).Groups(1).Value.Trim())
+    End Function
+
     Public Function Capability() As String
-        Return es.Fai(Function() String.Join(" ", [Enum].GetValues(GetType(ImapCapabilities)).Cast(Of ImapCapabilities)().
-            Where(Function(c) c <> ImapCapabilities.None AndAlso Cliente().Capabilities.HasFlag(c)).Select(Function(c) c.ToString().ToUpperInvariant())))
+        Return es.Fai(Function()
+                          Cliente()
+                          Return CapacitaAnnunciate()
+                      End Function)
     End Function
 
     Public Function HasCapability(name As String, capabilityResponse As String) As Boolean
@@ -260,6 +269,7 @@ Public Class Imap
     End Function
 
     Public Sub ClearSessionLog()
+        capacita = CapacitaAnnunciate()
         registro.Svuota()
     End Sub
 
