@@ -93,9 +93,12 @@ Public Class VELVOVOMicroRei
 			tif.SetField(TiffTag.PHOTOMETRIC, Photometric.RGB)
 			tif.SetField(TiffTag.PLANARCONFIG, PlanarConfig.CONTIG)
 			tif.SetField(TiffTag.COMPRESSION, Compression.LZW)
-			tif.SetField(TiffTag.XRESOLUTION, bmp.HorizontalResolution)
-			tif.SetField(TiffTag.YRESOLUTION, bmp.VerticalResolution)
-			tif.SetField(TiffTag.RESOLUTIONUNIT, ResUnit.INCH)
+			' la risoluzione della pagina acquisita, se il file la porta
+			If bmp.HorizontalResolution > 0 AndAlso bmp.VerticalResolution > 0 Then
+				tif.SetField(TiffTag.XRESOLUTION, bmp.HorizontalResolution)
+				tif.SetField(TiffTag.YRESOLUTION, bmp.VerticalResolution)
+				tif.SetField(TiffTag.RESOLUTIONUNIT, ResUnit.INCH)
+			End If
 			Dim dati As BitmapData = bmp.LockBits(New Rectangle(0, 0, bmp.Width, bmp.Height), ImageLockMode.ReadOnly, PixelFormat.Format24bppRgb)
 			Try
 				Dim riga(bmp.Width * 3 - 1) As Byte

@@ -34,6 +34,11 @@ Public Class ScannerTests
 
         utils.ProtocolAndAcquire("PROT 2026/000003", cfg, mCartella, "doc.tif", False, False)
         Assert.Equal(1, Pagine(doc))
+        ' la pagina salvata porta la risoluzione di quella acquisita (100 dpi dallo stand-in)
+        Using img As Image = Image.FromFile(doc)
+            Assert.Equal(100.0F, img.HorizontalResolution)
+            Assert.Equal(100.0F, img.VerticalResolution)
+        End Using
         ' il protocollo e' il testo che lo scanner stampa sul documento
         Assert.Equal("PROT 2026/000003", XDocument.Load(MicroReiVELVOVO.VELVOVOMicroRei.FileConfigMicroREI).Root.Element("FrontInkjetText").Value)
     End Sub

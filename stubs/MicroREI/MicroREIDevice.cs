@@ -3,18 +3,18 @@
 // code, so CreateObject("GarbeZo.MicroREI") gets it in place of the control.
 // - ReadXmlFile loads the configuration from MicroREI.xml in the program's folder; its element
 //   FrontInkjetText is the text the front inkjet prints on each document.
-// - AcquireSingle writes the front image of one document (a TIFF page with the printed text drawn
-//   on it) to the temporary folder and raises DocumentAcquired with that file.
+// - AcquireSingle writes the front image of one document (a 100-dpi grey TIFF page with the printed
+//   text drawn on it, written with LibTiff.NET) to the temporary folder and raises DocumentAcquired with that file.
 // - Results are 0 on success and a negative code on failure, with the reason in GetLastError.
 //   There are no MICR, OCR or barcode modules: those members report that.
 namespace MicroREIStub
 {
     using System;
     using System.Drawing;
-    using System.Drawing.Imaging;
     using System.IO;
     using System.Runtime.InteropServices;
     using System.Xml.Linq;
+    using BitMiracle.LibTiff.Classic;
     using GarbeZo;
 
     [ProgId("GarbeZo.MicroREI")]
@@ -107,11 +107,37 @@ namespace MicroREIStub
                     g.Clear(Color.White);
                     g.DrawString(printText, font, Brushes.Black, 40, 30);
                 }
-                page.Save(front, ImageFormat.Tiff);
+                WriteGreyTiff(page, front);
             }
             int freeBitmapOnReturn = 0;
             DocumentAcquired?.Invoke(0, 0, front, "", "", "", ref freeBitmapOnReturn, 1, Ok);
             return Ok;
+        }
+
+        /// <summary>
+        /// Writes the page as an 8-bit grey TIFF that carries its resolution, as the device's images do
+        /// (libgdiplus, Mono's Bitmap.Save, leaves the resolution out of a TIFF).
+        /// </summary>
+        private static void WriteGreyTiff(Bitmap page, string file)
+        {
+            using (Tiff tif = Tiff.Open(file, "w"))
+            {
+                tif.SetField(TiffTag.IMAGEWIDTH, page.Width);
+                tif.SetField(TiffTag.IMAGELENGTH, page.Height);
+                tif.SetField(TiffTag.BITSPERSAMPLE, 8);
+                tif.SetField(TiffTag.SAMPLESPERPIXEL, 1);
+                tif.SetField(TiffTag.PHOTOMETRIC, Photometric.MINISBLACK);
+                tif.SetField(TiffTag.XRESOLUTION, page.HorizontalResolution);
+                tif.SetField(TiffTag.YRESOLUTION, page.VerticalResolution);
+                tif.SetField(TiffTag.RESOLUTIONUNIT, ResUnit.INCH);
+                byte[] row = new byte[page.Width];
+                for (int y = 0; y < page.Height; y++)
+                {
+                    for (int x = 0; x < page.Width; x++)
+                        row[x] = (byte)(page.GetPixel(x, y).GetBrightness() * 255);
+                    tif.WriteScanline(row, y);
+                }
+            }
         }
 
         public int AcquireLoop() => NotAvailable("AcquireLoop");
