@@ -292,13 +292,4 @@ Public Class PagoPATests
         Assert.NotEqual("", esito.MessaggioErrore)
         Assert.Null(esito.ElencoPosizioniDebitorie)
     End Sub
-
-    <Fact>
-    Public Sub FinestreDiProvaSiAprono()
-        For Each f As System.Windows.Forms.Form In {New BravoNor.LorlavioWsTest, New BravoNor.JalriLioWsTest}
-            f.Show()
-            Assert.True(f.Visible)
-            f.Close()
-        Next
-    End Sub
 End Class

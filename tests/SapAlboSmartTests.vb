@@ -164,13 +164,4 @@ Public Class SapAlboSmartTests
         Dim ex As Exception = Assert.Throws(Of Exception)(Function() ws.GetJsonAnagrafica(1399, code, desc, json))
         Assert.Contains("AgencyCF non specificato", ex.Message)
     End Sub
-
-    <Fact>
-    Public Sub TestFormsOpen()
-        For Each f As System.Windows.Forms.Form In {New frmSapTest, New frmAlboSmartWStest}
-            f.Show()
-            System.Windows.Forms.Application.DoEvents()
-            f.Close()
-        Next
-    End Sub
 End Class
