@@ -1,6 +1,7 @@
 ''' <summary>
-''' Log degli errori e dei messaggi: una riga di testo per voce, aggiunta al file LogFile
-''' (VB56UtilsDotNet.log nella cartella temporanea).
+''' Log degli errori e dei messaggi: ogni voce, aggiunta al file LogFile (VB56UtilsDotNet.log nella
+''' cartella temporanea), comincia con data e ora; quella di un errore occupa piu' righe (descrizione,
+''' messaggio e, se chiesto, eccezioni interne e stack).
 ''' </summary>
 Public Class ErrorLog
     Public Shared ReadOnly LogFile As String = Path.Combine(Path.GetTempPath(), "VB56UtilsDotNet.log")
