@@ -13,13 +13,14 @@ Module Program
         Console.WriteLine("Press Enter to stop; paga <codice ente> <numero avviso o IUV> marks a PagoPA position paid; posizione <anno> <codice riferimento> <codice fiscale> <importo> <denominazione> puts a debt position in the register.")
         Dim riga As String = Console.ReadLine()
         Do While Not String.IsNullOrWhiteSpace(riga)
-            Dim parti() As String = riga.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+            ' at most six parts: the last one of "posizione" is the name, spaces and all
+            Dim parti() As String = riga.Split(New Char() {" "c}, 6, StringSplitOptions.RemoveEmptyEntries)
             Try
                 If parti.Length = 3 AndAlso parti(0) = "paga" Then
                     PlugAndPayArchivio.SegnaPagata(parti(1), parti(2), Now)
                     Console.WriteLine("Pagata: " & parti(2))
                 ElseIf parti.Length > 0 AndAlso parti(0) = "posizione" Then
-                    AggiungiPosizione(riga.Split(New Char() {" "c}, 6, StringSplitOptions.RemoveEmptyEntries))
+                    AggiungiPosizione(parti)
                 Else
                     Console.WriteLine("Comando sconosciuto: " & riga)
                 End If
@@ -40,9 +41,10 @@ Module Program
         ElseIf Not Decimal.TryParse(parti(4), NumberStyles.AllowDecimalPoint, CultureInfo.InvariantCulture, importo) Then
             Console.WriteLine("Importo non valido: " & parti(4))
         Else
+            Dim denominazione As String = parti(5).Trim()
             PagoDigitaleStandIn.AggiungiPosizione(New PosizioniDebitorie With {.Anno = anno, .CodiceRiferimento = parti(2),
-                .CodiceFiscale = parti(3), .Importo = importo, .Denominazione = parti(5).Trim()})
-            Console.WriteLine("Posizione " & parti(2) & " messa nel registro " & anno & ": " & parti(5).Trim() & ", " & importo.ToString(CultureInfo.InvariantCulture) & " euro")
+                .CodiceFiscale = parti(3), .Importo = importo, .Denominazione = denominazione})
+            Console.WriteLine("Posizione " & parti(2) & " messa nel registro " & anno & ": " & denominazione & ", " & importo.ToString(CultureInfo.InvariantCulture) & " euro")
         End If
     End Sub
 End Module
