@@ -96,9 +96,18 @@ Public Class SapAlboSmartTests
     <Fact>
     Public Sub AlboSmartLatePaymentQuotes()
         Dim ws As AlboSmartWS = Albo()
-        Assert.True(ws.PostJsonQuotaLatePayment("{""year"":2031,""registry-category"":""ALBO"",""is-manual"":true,""payment-contribution"":""ORD""}", code, desc, json))
+        Assert.True(ws.PostJsonQuotaLatePayment("{""year"":2031,""registry-category"":""ALBO"",""is-manual"":true,""payment-contribution"":""ORD"",""amount"":12.5}", code, desc, json))
         Dim id As Integer = CInt(JObject.Parse(json)("id"))
         Assert.True(ws.GetJsonQuoteLatepayment(code, desc, json, 2031, "ALBO", pIsManual:=enNullableBoolean.eTrue, pSkipAccounted:=True))
+        Assert.Equal({id}, Ids())
+        ' The amount filter is sent with a decimal point, also where the culture writes a comma.
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+        Try
+            Assert.True(ws.GetJsonQuoteLatepayment(code, desc, json, 2031, "ALBO", pAmount:=12.5D))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
         Assert.Equal({id}, Ids())
         Assert.True(ws.GetJsonQuotaLatePayment(id, "ORD", code, desc, json))
 
@@ -158,6 +167,11 @@ Public Class SapAlboSmartTests
         ws.AgencyCF = "99999999999"
         Assert.False(ws.GetJsonAnagrafica(1399, code, desc, json))
         Assert.Equal(403, code)
+
+        ' A back end that gives no response: the network error itself is reported.
+        ws = Albo()
+        ws.BackEndUrl = "http://127.0.0.1:1/api"
+        Assert.IsType(Of Net.Sockets.SocketException)(Assert.Throws(Of Exception)(Function() ws.GetJsonAnagrafica(1399, code, desc, json)).GetBaseException())
 
         ' A missing AgencyCF is refused before any call.
         ws.AgencyCF = ""

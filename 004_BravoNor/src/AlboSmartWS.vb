@@ -440,7 +440,7 @@ Public Class AlboSmartWS
             ' Only a positive amount is sent, so zero and negative amounts are left out as well as
             ' the sentinel.
             If pAmount > 0 Then
-                url = url & "&amount=" & HttpUtility.UrlEncode(pAmount.ToString())
+                url = url & "&amount=" & HttpUtility.UrlEncode(pAmount.ToString(System.Globalization.CultureInfo.InvariantCulture))
             End If
             If VeryCommonCommands.NullToString(pDescription, "").Trim <> "" Then
                 url = url & "&description=" & HttpUtility.UrlEncode(pDescription)
@@ -968,9 +968,11 @@ Public Class AlboSmartWS
             resp = CType(pReq.GetResponse(), HttpWebResponse)
         Catch errResp As WebException
             ' A failed request that got no HTTP response at all, such as a timeout or name lookup
-            ' failure, leaves resp as Nothing, so the next line throws and UrlMETHOD's handler
-            ' reports it. Exceptions other than WebException are not caught here and reach the
-            ' same handler.
+            ' failure, is rethrown as is, and UrlMETHOD's handler reports it. Exceptions other
+            ' than WebException are not caught here and reach the same handler.
+            If errResp.Response Is Nothing Then
+                Throw
+            End If
             resp = CType(errResp.Response, HttpWebResponse)
         End Try
         pRETrespStatusCode = CType(resp.StatusCode, Integer)
