@@ -97,6 +97,8 @@ Public Class ChilkatMailTests
         Dim pacchetto As Object = im.FetchBundle(spostati)
         Assert.Equal(1, CInt(pacchetto.MessageCount))
         Assert.Equal(oggetto, pacchetto.GetEmail(0).Subject)
+        Assert.Equal(oggetto, pacchetto.FindByHeader("Subject", oggetto).Subject)
+        Assert.Null(pacchetto.FindByHeader("Subject", "nessun oggetto"))
         Assert.True(im.SetFlag(spostati.GetId(0), True, "Deleted", 1), im.LastErrorText)
         Assert.True(im.Expunge(), im.LastErrorText)
         Assert.Equal(0, CInt(im.Search("ALL", True).Count))

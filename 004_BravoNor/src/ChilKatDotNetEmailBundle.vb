@@ -106,9 +106,11 @@ Public Class ChilKatDotNetEmailBundle
     End Function
 
     Public Function FindByHeader(ByVal headerFieldName As System.String, ByVal headerFieldValue As System.String) As ChilkatDotNetEmail
-        ' New never yields Nothing, so the caller always gets a wrapper, whatever the library
-        ' returned for a header that is not found.
-        Return New ChilkatDotNetEmail(Me.pBase.FindByHeader(headerFieldName, headerFieldValue))
+        ' When the library returns Nothing for a header that is not found, the caller gets
+        ' Nothing as well; otherwise the result is wrapped.
+        Dim found As Chilkat.Email = Me.pBase.FindByHeader(headerFieldName, headerFieldValue)
+        If found Is Nothing Then Return Nothing
+        Return New ChilkatDotNetEmail(found)
     End Function
 
     Public Function GetEmail(ByVal index As System.Int32) As ChilkatDotNetEmail
