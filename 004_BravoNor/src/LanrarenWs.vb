@@ -137,8 +137,9 @@ Public Class LanrarenWs
         ' Returns True on success and never False: any failure, including while building the
         ' request or reading the file, is rethrown as a new Exception carrying the ManageError
         ' text. The ByRef outputs are set only after the service replies.
+        Dim vPort As InstancePort3Client = Nothing
         Try
-            Dim vPort As InstancePort3Client = GetInstancePort3Client()
+            vPort = GetInstancePort3Client()
 
             Dim vReq As New InstanceMessageCreateRequest()
             ' The item id, instance type, storyboard and contact codes below are fixed; only
@@ -252,6 +253,8 @@ Public Class LanrarenWs
             ' Left empty, so ManageError adds no leading line.
             Dim vExtraInfo As String = ""
             Throw New Exception(Me.ManageError(ex, vExtraInfo), ex)
+        Finally
+            VeryCommonCommands.CloseClient(vPort)
         End Try
     End Function
 

@@ -312,6 +312,23 @@ Module VeryCommonCommands
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Closes a service client once its call is done; a faulted client, or one that fails to
+    ''' close, is aborted instead.
+    ''' </summary>
+    Public Sub CloseClient(ByVal pClient As ICommunicationObject)
+        If pClient Is Nothing Then Return
+        Try
+            If pClient.State = CommunicationState.Faulted Then
+                pClient.Abort()
+            Else
+                pClient.Close()
+            End If
+        Catch
+            pClient.Abort()
+        End Try
+    End Sub
+
 End Module
 
 <System.Runtime.InteropServices.ComVisible(False)> _
