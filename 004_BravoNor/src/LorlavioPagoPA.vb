@@ -370,6 +370,7 @@ Public Class LorlavioPagoPA
         ByRef pRETerrore As String _
     ) As Boolean
 
+        Dim client As VB56Webservice.LorlaVioDigitBusPayment.PlugAndPayPaymentClient = Nothing
         Try
 
             If LogParams Then
@@ -395,7 +396,7 @@ Public Class LorlavioPagoPA
             End If
 
 
-            Dim client As VB56Webservice.LorlaVioDigitBusPayment.PlugAndPayPaymentClient = GetWSclient_Payment()
+            client = GetWSclient_Payment()
 
             Dim rq As New VB56Webservice.LorlaVioDigitBusPayment.RichiestaInviaCarrelloPosizioni
 
@@ -532,12 +533,15 @@ Public Class LorlavioPagoPA
             ' The original exception is kept as InnerException. The message lists the
             ' parameters on one line separated by " - ", unlike the multi-line log above.
             Throw New Exception(ManageError(ex, params_to_string), ex)
+        Finally
+            VeryCommonCommands.CloseClient(client)
         End Try
 
     End Function
 
     <DispId(9)> _
     Public Function EliminaPosizione(pIUV As String) As Boolean
+        Dim client As VB56Webservice.LorlaVioDigitBusFeed.PlugAndPayFeedClient = Nothing
         Try
 
             If LogParams Then
@@ -545,7 +549,7 @@ Public Class LorlavioPagoPA
                 VeryCommonCommands.LogMessage2("Parametri EliminaPosizione: " & vbNewLine & params_to_string & vbNewLine & vbNewLine, True)
             End If
 
-            Dim client As VB56Webservice.LorlaVioDigitBusFeed.PlugAndPayFeedClient = GetWSclient_Feed()
+            client = GetWSclient_Feed()
 
             Dim rq_elimina As New VB56Webservice.LorlaVioDigitBusFeed.RichiestaRimuoviPosizione
 
@@ -560,11 +564,14 @@ Public Class LorlavioPagoPA
         Catch ex As Exception
             Dim params_to_string As String = " - pIUV = " & pIUV
             Throw New Exception(ManageError(ex, params_to_string), ex)
+        Finally
+            VeryCommonCommands.CloseClient(client)
         End Try
     End Function
 
     <DispId(12)> _
     Public Function RicercaPagamentiGiornalieriDataOra(pData As Date, pOraInizio As Integer, pOraFine As Integer) As LorlavioPagoPa_PagamentoGiornaliero()
+        Dim client As VB56Webservice.LorlaVioDigitBusDeliver.PlugAndPayDeliverClient = Nothing
         Try
             If LogParams Then
                 Dim params_to_string As String = " - pData  = " & pData.ToShortDateString _
@@ -573,7 +580,7 @@ Public Class LorlavioPagoPA
                 VeryCommonCommands.LogMessage2("Parametri RicercaPagamentiGiornalieri: " & vbNewLine & params_to_string & vbNewLine & vbNewLine, True)
             End If
 
-            Dim client As VB56Webservice.LorlaVioDigitBusDeliver.PlugAndPayDeliverClient = GetWSclient_Deliver()
+            client = GetWSclient_Deliver()
 
             Dim rq_files As New VB56Webservice.LorlaVioDigitBusDeliver.RichiestaRicercaPagamentiGiornalieri
 
@@ -610,6 +617,8 @@ Public Class LorlavioPagoPA
                                                & vbNewLine & " - pOraInizio  = " & VeryCommonCommands.NullToInt(pOraInizio, -1) _
                                                & vbNewLine & " - pOraFine  = " & VeryCommonCommands.NullToInt(pOraFine, -1) & vbNewLine
             Throw New Exception(ManageError(ex, params_to_string), ex)
+        Finally
+            VeryCommonCommands.CloseClient(client)
         End Try
     End Function
 
@@ -621,6 +630,7 @@ Public Class LorlavioPagoPA
 
     <DispId(14)> _
     Public Function RicercaArricchitaPosizionePerIdentificativo(pCodiceIdentificativo As String) As LorlavioPagoPa_PosizioneArricchita
+        Dim client As VB56Webservice.LorlaVioDigitBusDeliver.PlugAndPayDeliverClient = Nothing
         Try
 
             If LogParams Then
@@ -628,7 +638,7 @@ Public Class LorlavioPagoPA
                 VeryCommonCommands.LogMessage2("Parametri RicercaArricchitaPosizionePerIdentificativo: " & vbNewLine & params_to_string & vbNewLine & vbNewLine, True)
             End If
 
-            Dim client As VB56Webservice.LorlaVioDigitBusDeliver.PlugAndPayDeliverClient = GetWSclient_Deliver()
+            client = GetWSclient_Deliver()
 
             Dim rq_ricerca_arricchitaPosizionePerIdentificativo As New VB56Webservice.LorlaVioDigitBusDeliver.RichiestaRicercaPosizionePerIdentificavo
             rq_ricerca_arricchitaPosizionePerIdentificativo.CodiceEnte = CodEnteCreditore
@@ -642,11 +652,14 @@ Public Class LorlavioPagoPA
         Catch ex As Exception
             Dim params_to_string As String = " - pCodiceIdentificativo  = " & pCodiceIdentificativo
             Throw New Exception(ManageError(ex, params_to_string), ex)
+        Finally
+            VeryCommonCommands.CloseClient(client)
         End Try
     End Function
 
     <DispId(15)> _
     Public Function RecuperoDettagliRiversamentoPerIdentificativo(pCodiceIdentificativo As String) As LorlavioPagoPa_PosizioneDebitoria()
+        Dim client As VB56Webservice.LorlaVioDigitBusDeliver.PlugAndPayDeliverClient = Nothing
         Try
 
             If LogParams Then
@@ -654,7 +667,7 @@ Public Class LorlavioPagoPA
                 VeryCommonCommands.LogMessage2("Parametri RecuperoDettagliRiversamentoPerIdentificativo: " & vbNewLine & params_to_string & vbNewLine & vbNewLine, True)
             End If
 
-            Dim client As VB56Webservice.LorlaVioDigitBusDeliver.PlugAndPayDeliverClient = GetWSclient_Deliver()
+            client = GetWSclient_Deliver()
 
             Dim rq_dettaglio As New VB56Webservice.LorlaVioDigitBusDeliver.RichiestaRicercaDettagliRiversamentoPerIdentificativo
             rq_dettaglio.CodiceEnte = CodEnteCreditore
@@ -676,6 +689,8 @@ Public Class LorlavioPagoPA
         Catch ex As Exception
             Dim params_to_string As String = " - pCodiceIdentificativo  = " & pCodiceIdentificativo
             Throw New Exception(ManageError(ex, params_to_string), ex)
+        Finally
+            VeryCommonCommands.CloseClient(client)
         End Try
     End Function
 
@@ -689,6 +704,7 @@ Public Class LorlavioPagoPA
         ByRef pRETtotalePagine As String _
     ) As LorlavioPagoPa_PagamentoGiornalieroArricchito()
 
+        Dim client As VB56Webservice.LorlaVioDigitBusDeliver.PlugAndPayDeliverClient = Nothing
         Try
             If LogParams Then
                 Dim params_to_string As String = " - pDataInizio  = " & pDataInizio.ToShortDateString _
@@ -698,7 +714,7 @@ Public Class LorlavioPagoPA
                 VeryCommonCommands.LogMessage2("Parametri RicercaPagamentiPerDate: " & vbNewLine & params_to_string & vbNewLine & vbNewLine, True)
             End If
 
-            Dim client As VB56Webservice.LorlaVioDigitBusDeliver.PlugAndPayDeliverClient = GetWSclient_Deliver()
+            client = GetWSclient_Deliver()
 
             Dim rq_pagamentiArricchita As New VB56Webservice.LorlaVioDigitBusDeliver.RichiestaRicercaPagamentiPerDate
             rq_pagamentiArricchita.CodiceEnte = CodEnteCreditore
@@ -735,6 +751,8 @@ Public Class LorlavioPagoPA
                            & vbNewLine & " - pNumeroPagina  = " & VeryCommonCommands.NullToInt(pNumeroPagina, -1) _
                            & vbNewLine
             Throw New Exception(ManageError(ex, params_to_string), ex)
+        Finally
+            VeryCommonCommands.CloseClient(client)
         End Try
     End Function
 
@@ -753,6 +771,7 @@ Public Class LorlavioPagoPA
     ) As Boolean
 
         Dim rq_rettifica As VB56Webservice.LorlaVioDigitBusFeed.RichiestaRettificaPosizione
+        Dim client As VB56Webservice.LorlaVioDigitBusFeed.PlugAndPayFeedClient = Nothing
         Try
 
             If LogParams Then
@@ -767,7 +786,7 @@ Public Class LorlavioPagoPA
             End If
 
 
-            Dim client As VB56Webservice.LorlaVioDigitBusFeed.PlugAndPayFeedClient = GetWSclient_Feed()
+            client = GetWSclient_Feed()
 
             rq_rettifica = New VB56Webservice.LorlaVioDigitBusFeed.RichiestaRettificaPosizione
             rq_rettifica.CodiceEnte = CodEnteCreditore
@@ -872,6 +891,8 @@ Public Class LorlavioPagoPA
 
             End If
 
+        Finally
+            VeryCommonCommands.CloseClient(client)
         End Try
 
     End Function
@@ -904,6 +925,7 @@ Public Class LorlavioPagoPA
     ) As Boolean
 
 
+        Dim client As VB56Webservice.LorlaVioDigitBusFeed.PlugAndPayFeedClient = Nothing
         Try
 
             If LogParams Then
@@ -927,7 +949,7 @@ Public Class LorlavioPagoPA
                 VeryCommonCommands.LogMessage2("Parametri CaricaPosizionePredeterminata: " & vbNewLine & params_to_string & vbNewLine & vbNewLine, True)
             End If
 
-            Dim client As VB56Webservice.LorlaVioDigitBusFeed.PlugAndPayFeedClient = GetWSclient_Feed()
+            client = GetWSclient_Feed()
 
             Dim rq As New VB56Webservice.LorlaVioDigitBusFeed.RichiestaCaricaPosizione
 
@@ -1043,6 +1065,8 @@ Public Class LorlavioPagoPA
                               & " - pDatiFatturazione_CodiceIsoNazione  = " & pDatiFatturazione_CodiceIsoNazione _
                               & " - pDatiFatturazione_Nazione  = " & pDatiFatturazione_Nazione
             Throw New Exception(ManageError(ex, params_to_string), ex)
+        Finally
+            VeryCommonCommands.CloseClient(client)
         End Try
 
     End Function
