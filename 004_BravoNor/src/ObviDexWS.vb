@@ -174,10 +174,12 @@ Imports System.ServiceModel
                                    pDataA As Date,
                                    ByRef pRetError As String) As ObviDex_ScaricaDoc_Documento()
 
+        Dim lWS As ObviDexPriveroScaricaDoc.ScaricaDocumentiClient = Nothing
         pRetError = ""
         Try
 
-            Dim lRetDoc() As ObviDexPriveroScaricaDoc.Documento = GetWsPriveroScaricaDoc().ListaDocumenti(pRetError, User, Password, pDataDa, pDataA)
+            lWS = GetWsPriveroScaricaDoc()
+            Dim lRetDoc() As ObviDexPriveroScaricaDoc.Documento = lWS.ListaDocumenti(pRetError, User, Password, pDataDa, pDataA)
             Dim lRet(lRetDoc.Length - 1) As ObviDex_ScaricaDoc_Documento
             For I As Integer = 0 To lRetDoc.Length - 1
                 lRet(I) = New ObviDex_ScaricaDoc_Documento(lRetDoc(I))
@@ -189,6 +191,8 @@ Imports System.ServiceModel
             Dim lExtraInfo As String = " - pRetError = " & pRetError & " - pDataDa = " & pDataDa.ToShortDateString & " - pDataA = " & pDataA.ToShortDateString
             Throw New Exception(ManageError(ex, lExtraInfo), ex)
 
+        Finally
+            VeryCommonCommands.CloseClient(lWS)
         End Try
 
     End Function
@@ -196,10 +200,12 @@ Imports System.ServiceModel
     Public Function ListaFiles(pIdDocumentaleFile As Integer,
                                ByRef pRetError As String) As ObviDex_ScaricaDoc_DocumentoFile()
 
+        Dim lWS As ObviDexPriveroScaricaDoc.ScaricaDocumentiClient = Nothing
         pRetError = ""
         Try
 
-            Dim lRetDoc() As ObviDexPriveroScaricaDoc.DocumentoFile = GetWsPriveroScaricaDoc().ListaFiles(pRetError, User, Password, pIdDocumentaleFile)
+            lWS = GetWsPriveroScaricaDoc()
+            Dim lRetDoc() As ObviDexPriveroScaricaDoc.DocumentoFile = lWS.ListaFiles(pRetError, User, Password, pIdDocumentaleFile)
             Dim lRet(lRetDoc.Length - 1) As ObviDex_ScaricaDoc_DocumentoFile
             For I As Integer = 0 To lRetDoc.Length - 1
                 lRet(I) = New ObviDex_ScaricaDoc_DocumentoFile(lRetDoc(I))
@@ -211,6 +217,8 @@ Imports System.ServiceModel
             Dim lExtraInfo As String = " - pRetError = " & pRetError & " - pIdDocumentaleFile = " & pIdDocumentaleFile
             Throw New Exception(ManageError(ex, lExtraInfo), ex)
 
+        Finally
+            VeryCommonCommands.CloseClient(lWS)
         End Try
 
     End Function
@@ -230,11 +238,12 @@ Imports System.ServiceModel
                                ByRef pRetError As String) As Integer
 
         Dim lIDDoc As Integer?
+        Dim lWS As ObviDexPriveroCaricaDoc.CaricaDocumentiClient = Nothing
 
         pRetError = ""
         Try
 
-            Dim lWS As ObviDexPriveroCaricaDoc.CaricaDocumentiClient = GetWsPriveroCaricaDoc()
+            lWS = GetWsPriveroCaricaDoc()
             pRetError = ""
             Dim lDoc As New ObviDexPriveroCaricaDoc.Documento()
             lDoc.CodiceEntita = pCodiceEntita
@@ -287,16 +296,20 @@ Imports System.ServiceModel
             End If
             Throw New Exception(ManageError(ex, lExtraInfo), ex)
 
+        Finally
+            VeryCommonCommands.CloseClient(lWS)
         End Try
 
     End Function
     Public Function ListaQuoteIscritti(ByRef pRetError As String) As ADODB.Recordset
 
         Dim lDt As DataTable = Nothing
+        Dim lWS As ObviDexPriveroScaricaDoc.ScaricaDocumentiClient = Nothing
         pRetError = ""
         Try
 
-            lDt = GetWsPriveroScaricaDoc().ListaQuoteIscritti(pRetError, User, Password)
+            lWS = GetWsPriveroScaricaDoc()
+            lDt = lWS.ListaQuoteIscritti(pRetError, User, Password)
             Return DatatableToRecordset.DtToRecordset(lDt)
 
         Catch ex As Exception
@@ -307,6 +320,8 @@ Imports System.ServiceModel
 
             Throw New Exception(ManageError(ex, lExtraInfo), ex)
 
+        Finally
+            VeryCommonCommands.CloseClient(lWS)
         End Try
 
     End Function
@@ -318,10 +333,11 @@ Imports System.ServiceModel
                                                            pAnno As Integer,
                                                            ByRef pRetError As String) As Boolean
 
+        Dim lWS As ObviDexPriveroCaricaDoc.CaricaDocumentiClient = Nothing
         pRetError = ""
         Try
 
-            Dim lWS As ObviDexPriveroCaricaDoc.CaricaDocumentiClient = GetWsPriveroCaricaDoc()
+            lWS = GetWsPriveroCaricaDoc()
             pRetError = ""
             Return lWS.CaricaQuoteIscrittiRiscossiEregistrati(pRetError, User, Password, pCodiceFiscale, pDataVersamento, pImporto, pAnno)
 
@@ -335,16 +351,19 @@ Imports System.ServiceModel
 
             Throw New Exception(ManageError(ex, lExtraInfo), ex)
 
+        Finally
+            VeryCommonCommands.CloseClient(lWS)
         End Try
 
     End Function
 
     Public Function CaricaFattura(ByRef pRetNumProtocollo As String, pFilename As String, ByRef pRetError As String) As Boolean
 
+        Dim lWS As ObviDexPriveroCaricaDoc.CaricaDocumentiClient = Nothing
         pRetError = ""
         Try
 
-            Dim lWS As ObviDexPriveroCaricaDoc.CaricaDocumentiClient = GetWsPriveroCaricaDoc()
+            lWS = GetWsPriveroCaricaDoc()
             pRetError = ""
             Return lWS.CaricaFattura(pRetError, pRetNumProtocollo, User, Password, System.IO.File.ReadAllBytes(pFilename), IO.Path.GetFileName(pFilename))
 
@@ -369,6 +388,8 @@ Imports System.ServiceModel
             End If
             Throw New Exception(ManageError(ex, lExtraInfo), ex)
 
+        Finally
+            VeryCommonCommands.CloseClient(lWS)
         End Try
 
     End Function
@@ -377,10 +398,11 @@ Imports System.ServiceModel
                                pFilename As String,
                                ByRef pRetError As String) As Boolean
 
+        Dim lWS As ObviDexPriveroCaricaDoc.CaricaDocumentiClient = Nothing
         pRetError = ""
         Try
 
-            Dim lWS As ObviDexPriveroCaricaDoc.CaricaDocumentiClient = GetWsPriveroCaricaDoc()
+            lWS = GetWsPriveroCaricaDoc()
             pRetError = ""
             Return lWS.CaricaFileQuote(pRetError, User, Password, pCodiceFiscale, IO.Path.GetFileName(pFilename), System.IO.File.ReadAllBytes(pFilename))
 
@@ -405,6 +427,8 @@ Imports System.ServiceModel
             End If
             Throw New Exception(ManageError(ex, lExtraInfo), ex)
 
+        Finally
+            VeryCommonCommands.CloseClient(lWS)
         End Try
 
     End Function
@@ -428,11 +452,12 @@ Imports System.ServiceModel
                                ByVal pDataEmissioneDocumento As Object) As Integer
 
         Dim lIDDoc As Integer?
+        Dim lWS As ObviDexPriveroCaricaDoc.CaricaDocumentiClient = Nothing
 
         pRetError = ""
         Try
 
-            Dim lWS As ObviDexPriveroCaricaDoc.CaricaDocumentiClient = GetWsPriveroCaricaDoc()
+            lWS = GetWsPriveroCaricaDoc()
             pRetError = ""
             Dim lDoc As New ObviDexPriveroCaricaDoc.Documento()
             lDoc.CodiceEntita = pCodiceEntita
@@ -491,6 +516,8 @@ Imports System.ServiceModel
             End If
             Throw New Exception(ManageError(ex, lExtraInfo), ex)
 
+        Finally
+            VeryCommonCommands.CloseClient(lWS)
         End Try
 
     End Function
@@ -539,10 +566,11 @@ Imports System.ServiceModel
                                                            pCausale As String,
                                                            ByRef pRetError As String) As Boolean
 
+        Dim lWS As ObviDexVelvizoCaricaDoc.CaricaDocumentiClient = Nothing
         pRetError = ""
         Try
 
-            Dim lWS As ObviDexVelvizoCaricaDoc.CaricaDocumentiClient = GetWsVelvizoCaricaDoc()
+            lWS = GetWsVelvizoCaricaDoc()
             pRetError = ""
             Return lWS.CaricaQuoteIscrittiRiscossiEregistrati(pRetError, User, Password, pCodiceFiscale, pDataVersamento, pImporto, pAnno, pDataScadenza, pCausale)
 
@@ -559,6 +587,8 @@ Imports System.ServiceModel
 
             Throw New Exception(ManageError(ex, lExtraInfo), ex)
 
+        Finally
+            VeryCommonCommands.CloseClient(lWS)
         End Try
 
     End Function
