@@ -225,6 +225,7 @@ Public Class ZaldenoWS
     ''' </summary>
     Public Sub Login(ByRef pRetTokenDST As String, <MarshalAs(UnmanagedType.Currency)> ByRef pRetErrNumber As Decimal, ByRef pRetErrString As String)
 
+        Dim LoginClient As DOCAREAprotoSoapClient = Nothing
         Try
 
             ' Metto i controlli del caso
@@ -241,7 +242,8 @@ Public Class ZaldenoWS
 
             ' CodEnte, Username and Password must be set before this call; they are sent exactly
             ' as they stand.
-            Dim LoginRet As LoginRet = GetWS().Login(Me.CodEnte, Me.Username, Me.Password)
+            LoginClient = GetWS()
+            Dim LoginRet As LoginRet = LoginClient.Login(Me.CodEnte, Me.Username, Me.Password)
 
             pRetTokenDST = LoginRet.strDST
             pRetErrNumber = LoginRet.lngErrNumber
@@ -256,6 +258,8 @@ Public Class ZaldenoWS
             ' ByRef parameters held when the failure happened, which may be partly assigned.
             Throw New Exception(ManageError(ex, msg), ex)
 
+        Finally
+            VeryCommonCommands.CloseClient(LoginClient)
         End Try
 
     End Sub
@@ -266,6 +270,7 @@ Public Class ZaldenoWS
     ''' </summary>
     Public Sub Inserimento(ByVal pTokenDST As String, ByVal pFileName As String, <MarshalAs(UnmanagedType.Currency)> ByRef pRetDocID As Decimal, <MarshalAs(UnmanagedType.Currency)> ByRef pRetErrNumber As Decimal, ByRef pRetErrString As String)
 
+        Dim DfdClient As DOCAREAprotoSoapClient = Nothing
         Try
 
             ' Metto i controlli del caso
@@ -280,7 +285,7 @@ Public Class ZaldenoWS
                 VeryCommonCommands.LogMessage2("Parametri Login: " & vbCrLf & msg & vbCrLf & vbCrLf, True)
             End If
 
-            Dim DfdClient As DOCAREAprotoSoapClient = GetWS()
+            DfdClient = GetWS()
 
             ' The whole file is read into memory and base64 grows it by 4/3: a 3 MB file becomes a
             ' 4 MB string. A missing or locked file throws and ends in the Catch below.
@@ -301,6 +306,8 @@ Public Class ZaldenoWS
 
             Throw New Exception(ManageError(ex, msg), ex)
 
+        Finally
+            VeryCommonCommands.CloseClient(DfdClient)
         End Try
 
     End Sub
@@ -313,6 +320,7 @@ Public Class ZaldenoWS
                                <MarshalAs(UnmanagedType.Currency)> ByRef pRetAnnoPG As Decimal, <MarshalAs(UnmanagedType.Currency)> ByRef pRetNumPG As Decimal, ByRef pRetDataPG As String,
                                <MarshalAs(UnmanagedType.Currency)> ByRef pRetErrNumber As Decimal, ByRef pRetErrString As String)
 
+        Dim DfdClient As DOCAREAprotoSoapClient = Nothing
         Try
 
             ' Metto i controlli del caso
@@ -329,7 +337,7 @@ Public Class ZaldenoWS
                 VeryCommonCommands.LogMessage2("Parametri Login: " & vbCrLf & msg & vbCrLf & vbCrLf, True)
             End If
 
-            Dim DfdClient As DOCAREAprotoSoapClient = GetWS()
+            DfdClient = GetWS()
 
             Dim tmpString As String = Convert.ToBase64String(IO.File.ReadAllBytes(pSegnaturaXMLfileName))
             Dim ret As ProtocollazioneRet = DfdClient.ProtocollazioneBase64(Me.Username, pTokenDST, tmpString)
@@ -355,6 +363,8 @@ Public Class ZaldenoWS
 
             Throw New Exception(ManageError(ex, msg), ex)
 
+        Finally
+            VeryCommonCommands.CloseClient(DfdClient)
         End Try
 
     End Sub
