@@ -22,7 +22,10 @@ Public Class frmChilkatMailTest
             Dim r As Boolean
             r = mailman.SendEmail(mail)
 
-            If r = False Then Exit Sub
+            If r = False Then
+                MsgBox(mailman.LastErrorText)
+                Exit Sub
+            End If
 
             mailman.CloseSmtpConnection()
 
