@@ -97,20 +97,25 @@ Public Class JalriLioWS
 
     Public Function GetAllPosizioniDebitorie(pAnno As Integer) As JalriLio_EsitoPosizioniDebitorie
         Dim R1 As VB56Webservice.JalriLio.EsitoPosizioniDebitorie = Nothing
+        Dim Ws As VB56Webservice.JalriLio.PagoDigitaleServiceClient = Nothing
         Try
-            R1 = GetWs().GetAllPosizioniDebitorie(SerialKey, [User], [Password], pAnno.ToString)
+            Ws = GetWs()
+            R1 = Ws.GetAllPosizioniDebitorie(SerialKey, [User], [Password], pAnno.ToString)
             Return New JalriLio_EsitoPosizioniDebitorie(R1)
         Catch ex As Exception
             Dim R1MessaggioErrore As String = ""
             If R1 IsNot Nothing Then R1MessaggioErrore = R1.MessaggioErrore
             Dim ExtraInfo As String = " - MessaggioErrore = " & R1MessaggioErrore & " - pAnno = " & pAnno.ToString
             Throw New Exception(Me.ManageError(ex, ExtraInfo), ex)
+        Finally
+            VeryCommonCommands.CloseClient(Ws)
         End Try
     End Function
 
 
     Public Function SetAvvisiDiPagamento(pCodiceFiscale As String, pCodiceRiferimento As String, pDenominazione As String, pIUV As String, pTipoDebitore As String, pNomeFileAvvisoDiPagamento As String) As JalriLio_EsitoAvvisoPagamento
         Dim R1 As VB56Webservice.JalriLio.EsitoAvvisiPagamento = Nothing
+        Dim Ws As VB56Webservice.JalriLio.PagoDigitaleServiceClient = Nothing
         Try
             Dim AvvisoPagamento As New VB56Webservice.JalriLio.AvvisoPagamento
             AvvisoPagamento.CodiceFiscale = pCodiceFiscale
@@ -119,7 +124,8 @@ Public Class JalriLioWS
             AvvisoPagamento.IUV = pIUV
             AvvisoPagamento.TipoDebitore = pTipoDebitore
             AvvisoPagamento.AvvisoDiPagamento = System.IO.File.ReadAllBytes(pNomeFileAvvisoDiPagamento)
-            R1 = GetWs().SetAvvisiDiPagamento(SerialKey, [User], [Password], AvvisoPagamento)
+            Ws = GetWs()
+            R1 = Ws.SetAvvisiDiPagamento(SerialKey, [User], [Password], AvvisoPagamento)
             Return New JalriLio_EsitoAvvisoPagamento(R1)
         Catch ex As Exception
             Dim R1MessaggioErrore As String = ""
@@ -132,12 +138,15 @@ Public Class JalriLioWS
             ExtraInfo += " - pTipoDebitore = " & pTipoDebitore
             ExtraInfo += " - pNomeFileAvvisoDiPagamento = " & pNomeFileAvvisoDiPagamento
             Throw New Exception(Me.ManageError(ex, ExtraInfo), ex)
+        Finally
+            VeryCommonCommands.CloseClient(Ws)
         End Try
     End Function
 
 
     Public Function SetPosizioniDebitorie(pCodiceFiscale As String, pCodiceRiferimento As String, pDenominazione As String, pIdentificativoFlusso As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.Currency)> pImporto As Decimal, pIUV As String, pStato As String, pTipoDebitore As String, pDataChiusura As Date) As JalriLio_EsitoSituazioneContributiva
         Dim R1 As VB56Webservice.JalriLio.EsitoSituazioneContributiva = Nothing
+        Dim Ws As VB56Webservice.JalriLio.PagoDigitaleServiceClient = Nothing
         Try
             Dim SituazioneContributiva As New VB56Webservice.JalriLio.SituazioneContributiva
             SituazioneContributiva.CodiceFiscale = pCodiceFiscale
@@ -149,7 +158,8 @@ Public Class JalriLioWS
             SituazioneContributiva.Stato = pStato
             SituazioneContributiva.TipoDebitore = pTipoDebitore
             SituazioneContributiva.DataChiusura = pDataChiusura
-            R1 = GetWs().SetPosizioniDebitorie(SerialKey, [User], [Password], SituazioneContributiva)
+            Ws = GetWs()
+            R1 = Ws.SetPosizioniDebitorie(SerialKey, [User], [Password], SituazioneContributiva)
             Return New JalriLio_EsitoSituazioneContributiva(R1)
         Catch ex As Exception
             Dim R1MessaggioErrore As String = ""
@@ -164,6 +174,8 @@ Public Class JalriLioWS
             ExtraInfo += " - pStato = " & pStato
             ExtraInfo += " - pTipoDebitore = " & pTipoDebitore
             Throw New Exception(Me.ManageError(ex, ExtraInfo), ex)
+        Finally
+            VeryCommonCommands.CloseClient(Ws)
         End Try
     End Function
 

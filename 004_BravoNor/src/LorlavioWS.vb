@@ -144,8 +144,9 @@ Public Class LorlavioWS
     End Function
 
     Public Sub CreatePdfAvviso(pCodiceEnteCreditore As String, pCodiceServizio As String, pIdentificativoPosizione As String, pIdApplicazione As String, pPdfSaveFilename As String)
+        Dim client As GeneratorPdfBytesClient = Nothing
         Try
-            Dim client As GeneratorPdfBytesClient = GetWSclient()
+            client = GetWSclient()
             Dim richiesta As New RichiestaCreaAvvisoPdf()
             richiesta.codiceEnteCreditore = pCodiceEnteCreditore.Trim()
             richiesta.codiceServizio = pCodiceServizio.Trim()
@@ -162,13 +163,16 @@ Public Class LorlavioWS
             ' reaches the log.
             Dim extraInfo As String = " - pCodiceEnteCreditore = " & VeryCommonCommands.NullToString(pCodiceEnteCreditore, "") & " - pCodiceServizio = " & VeryCommonCommands.NullToString(pCodiceServizio, "") & " - pIdentificativoPosizione = " & VeryCommonCommands.NullToString(pIdentificativoPosizione, "") & " - pIdApplicazione = " & If(String.IsNullOrEmpty(pIdApplicazione), "", "***") & " - pPdfSaveFilename = " & VeryCommonCommands.NullToString(pPdfSaveFilename, "")
             Throw New Exception(ManageError(ex, extraInfo), ex)
+        Finally
+            VeryCommonCommands.CloseClient(client)
         End Try
     End Sub
 
     Public Sub CreatePdfAvviso_SalvaSoloSecondaPagina(pCodiceEnteCreditore As String, pCodiceServizio As String, pIdentificativoPosizione As String, pIdApplicazione As String, pPdfSaveFilename As String)
         Dim tempFile As String = ""
+        Dim client As GeneratorPdfBytesClient = Nothing
         Try
-            Dim client As GeneratorPdfBytesClient = GetWSclient()
+            client = GetWSclient()
             Dim richiesta As New RichiestaCreaAvvisoPdf()
             richiesta.codiceEnteCreditore = pCodiceEnteCreditore.Trim()
             richiesta.codiceServizio = pCodiceServizio.Trim()
@@ -191,12 +195,15 @@ Public Class LorlavioWS
         Catch ex As Exception
             Dim extraInfo As String = " - pCodiceEnteCreditore = " & VeryCommonCommands.NullToString(pCodiceEnteCreditore, "") & " - pCodiceServizio = " & VeryCommonCommands.NullToString(pCodiceServizio, "") & " - pIdentificativoPosizione = " & VeryCommonCommands.NullToString(pIdentificativoPosizione, "") & " - pIdApplicazione = " & If(String.IsNullOrEmpty(pIdApplicazione), "", "***") & " - pPdfSaveFilename = " & VeryCommonCommands.NullToString(pPdfSaveFilename, "") & " - File PDF temporaneo completo = " & VeryCommonCommands.NullToString(tempFile, "")
             Throw New Exception(ManageError(ex, extraInfo), ex)
+        Finally
+            VeryCommonCommands.CloseClient(client)
         End Try
     End Sub
 
     Public Sub CreatePdfRT(pCodiceEnteCreditore As String, pCodiceServizio As String, pIdentificativoPosizione As String, pIdApplicazione As String, pPdfSaveFilename As String)
+        Dim client As GeneratorPdfBytesClient = Nothing
         Try
-            Dim client As GeneratorPdfBytesClient = GetWSclient()
+            client = GetWSclient()
             Dim richiesta As New RichiestaCreaRTPdf()
             richiesta.codiceEnteCreditore = pCodiceEnteCreditore.Trim()
             richiesta.codiceServizio = pCodiceServizio.Trim()
@@ -207,6 +214,8 @@ Public Class LorlavioWS
         Catch ex As Exception
             Dim extraInfo As String = " - pCodiceEnteCreditore = " & VeryCommonCommands.NullToString(pCodiceEnteCreditore, "") & " - pCodiceServizio = " & VeryCommonCommands.NullToString(pCodiceServizio, "") & " - pIdentificativoPosizione = " & VeryCommonCommands.NullToString(pIdentificativoPosizione, "") & " - pIdApplicazione = " & If(String.IsNullOrEmpty(pIdApplicazione), "", "***") & " - pPdfSaveFilename = " & VeryCommonCommands.NullToString(pPdfSaveFilename, "")
             Throw New Exception(ManageError(ex, extraInfo), ex)
+        Finally
+            VeryCommonCommands.CloseClient(client)
         End Try
     End Sub
 

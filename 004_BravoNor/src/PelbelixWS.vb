@@ -127,6 +127,7 @@ Public Class PelbelixWS
         pRetErrCode = 0
         pRetRiga = 0
         pRetColonna = 0
+        Dim lWS As ProtocolloSoapClient = Nothing
         Try
 
             Dim lProto As New PelbelixSoap.ProtoIn()
@@ -159,7 +160,8 @@ Public Class PelbelixWS
             Dim lSerializer As New XmlSerializer(GetType(PelbelixSoap.ProtoIn))
             lSerializer.Serialize(lXmlIn, lProto)
 
-            Dim lXmlOut As String = GetWS().InserisciProtocolloEAnagraficheString(lXmlIn.ToString)
+            lWS = GetWS()
+            Dim lXmlOut As String = lWS.InserisciProtocolloEAnagraficheString(lXmlIn.ToString)
 
             Dim lOut As PelbelixSoap.ProtocolloOut = Nothing
             Dim lEx As Exception = Nothing
@@ -195,6 +197,8 @@ Public Class PelbelixWS
 
             Throw New Exception(ManageError(ex, msg), ex)
 
+        Finally
+            VeryCommonCommands.CloseClient(lWS)
         End Try
 
     End Sub
