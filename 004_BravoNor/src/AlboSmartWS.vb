@@ -201,8 +201,7 @@ Public Class AlboSmartWS
             Dim json As String = wc.DownloadString(urlMetadatiOidc)
             ' Only token_endpoint is read from the document; the other fields are ignored.
             Dim OIDCconfig_Redux As Json_AlboSmart_OIDCconfig_Redux = Newtonsoft.Json.JsonConvert.DeserializeObject(Of Json_AlboSmart_OIDCconfig_Redux)(json)
-            Dim AuthorizationTokenRequestEndpoint As String = OIDCconfig_Redux.token_endpoint
-            Return AuthorizationTokenRequestEndpoint
+            Return OIDCconfig_Redux.token_endpoint
         Catch ex As Exception
             Dim ExtraInfo As String = " - urlMetadatiOidc = " & VeryCommonCommands.NullToString(urlMetadatiOidc, "")
             Throw New Exception(ManageError(ex, ExtraInfo), ex)
