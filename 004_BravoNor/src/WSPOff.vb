@@ -302,11 +302,9 @@ Module VeryCommonCommands
 
     Public Sub ForceTls12()
         Try
-            ' 3072 is the value of SecurityProtocolType.Tls12, which the .NET Framework 4.0 enum
-            ' does not define. The assignment replaces the process-wide protocol set rather than
-            ' adding to it. If the runtime rejects the value, the error is swallowed and the
-            ' previous setting stays.
-            Net.ServicePointManager.SecurityProtocol = CType(3072, Net.SecurityProtocolType)
+            ' The assignment replaces the process-wide protocol set rather than adding to it. If
+            ' the runtime rejects the value, the error is swallowed and the previous setting stays.
+            Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
         Catch ex As Exception
 
         End Try
