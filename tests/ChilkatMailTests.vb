@@ -107,6 +107,42 @@ Public Class ChilkatMailTests
         im.Logout()
     End Sub
 
+    ''' <summary>
+    ''' The mail test form's button, its questions answered as a user would. A message box, shown only
+    ''' when the mail is not sent, is answered too and fails the test.
+    ''' </summary>
+    <Fact>
+    Public Sub MailTestFormSends()
+        Dim risposte As New Dictionary(Of String, String) From {{"SMTP:", Host}, {"From:", Indirizzo}, {"To:", Indirizzo}}
+        Dim domande As New List(Of String)
+        Dim im = Imap()
+        Assert.True(im.SelectMailbox("INBOX"), im.LastErrorText)
+        Dim prima As Integer = im.Search("SUBJECT ""Prova email chilkat .net""", True).Count
+        Using f As New BravoNor.frmChilkatMailTest, t As New Windows.Forms.Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each d In Windows.Forms.Application.OpenForms.OfType(Of Windows.Forms.Form)().Where(Function(x) x IsNot f).ToList()
+                                       Dim etichetta = FinestreDiProvaTests.Controlli(d).Where(Function(c) TypeOf c IsNot Windows.Forms.TextBox AndAlso TypeOf c IsNot Windows.Forms.Button AndAlso c.Text <> "").Select(Function(c) c.Text).FirstOrDefault()
+                                       domande.Add(etichetta)
+                                       Dim testo = FinestreDiProvaTests.Controlli(d).OfType(Of Windows.Forms.TextBox)().FirstOrDefault()
+                                       If testo IsNot Nothing AndAlso etichetta IsNot Nothing AndAlso risposte.ContainsKey(etichetta) Then testo.Text = risposte(etichetta)
+                                       d.DialogResult = Windows.Forms.DialogResult.OK
+                                   Next
+                               End Sub
+            f.Show()
+            t.Start()
+            FinestreDiProvaTests.Controlli(f).OfType(Of Windows.Forms.Button)().Single().PerformClick()
+            t.Stop()
+        End Using
+        Assert.Equal({"SMTP:", "From:", "To:"}, domande)
+        For tentativo = 1 To 40
+            If im.Search("SUBJECT ""Prova email chilkat .net""", True).Count > prima Then Exit For
+            Threading.Thread.Sleep(500)
+            Assert.True(im.SelectMailbox("INBOX"), im.LastErrorText)
+        Next
+        Assert.Equal(prima + 1, CInt(im.Search("SUBJECT ""Prova email chilkat .net""", True).Count))
+        im.Logout()
+    End Sub
+
     <Fact>
     Public Sub WrongPasswordFailsWithReason()
         Dim im As Object = CreateObject("BravoNor.ChilKatDotNetImap")

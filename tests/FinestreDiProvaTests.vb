@@ -8,7 +8,7 @@ Imports BravoNor
 ''' </summary>
 Public Class FinestreDiProvaTests
 
-    Private Shared Iterator Function Controlli(ByVal c As Control) As IEnumerable(Of Control)
+    Friend Shared Iterator Function Controlli(ByVal c As Control) As IEnumerable(Of Control)
         For Each figlio As Control In c.Controls
             Yield figlio
             For Each nipote In Controlli(figlio)

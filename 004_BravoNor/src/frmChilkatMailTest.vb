@@ -10,8 +10,11 @@ Public Class frmChilkatMailTest
             Call New MailMan().UnlockComponent("CHILKAT_UNLOCK_CODE")
 
             Dim mailman As New MailMan
+            ' The SMTP server and the sender are typed at run time, as the recipient is.
+            mailman.SmtpHost = InputBox("SMTP:", "SMTP:")
 
             Dim mail As Email = New Email()
+            mail.From = InputBox("From:", "From:")
             ' The timestamp makes each test mail distinguishable.
             mail.Subject = "Prova email chilkat .net " & Now.ToShortDateString & " " & Now.ToLongTimeString
             mail.Body = "test email chilkat.net " & Now.ToShortDateString & " " & Now.ToLongTimeString
