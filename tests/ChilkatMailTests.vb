@@ -16,12 +16,15 @@ Public Class ChilkatMailTests
         Return im
     End Function
 
-    ''' <summary>Searches INBOX for a subject until the SMTP server has delivered it (at most 20 s).</summary>
-    Private Shared Function Attendi(im As Object, oggetto As String) As Object
+    ''' <summary>
+    ''' Searches INBOX for a subject until the SMTP server has delivered one message more than the
+    ''' <paramref name="giaPresenti"/> already there (at most 20 s).
+    ''' </summary>
+    Private Shared Function Attendi(im As Object, oggetto As String, Optional giaPresenti As Integer = 0) As Object
         For tentativo = 1 To 40
             Assert.True(im.SelectMailbox("INBOX"), im.LastErrorText)
             Dim trovati As Object = im.Search("SUBJECT """ & oggetto & """", True)
-            If trovati.Count > 0 Then Return trovati
+            If trovati.Count > giaPresenti Then Return trovati
             Threading.Thread.Sleep(500)
         Next
         Throw New Xunit.Sdk.XunitException("message not delivered: " & oggetto)
@@ -134,12 +137,7 @@ Public Class ChilkatMailTests
             t.Stop()
         End Using
         Assert.Equal({"SMTP:", "From:", "To:"}, domande)
-        For tentativo = 1 To 40
-            If im.Search("SUBJECT ""Prova email chilkat .net""", True).Count > prima Then Exit For
-            Threading.Thread.Sleep(500)
-            Assert.True(im.SelectMailbox("INBOX"), im.LastErrorText)
-        Next
-        Assert.Equal(prima + 1, CInt(im.Search("SUBJECT ""Prova email chilkat .net""", True).Count))
+        Assert.Equal(prima + 1, CInt(Attendi(im, "Prova email chilkat .net", prima).Count))
         im.Logout()
     End Sub
 
